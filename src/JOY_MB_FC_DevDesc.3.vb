@@ -1,0 +1,383 @@
+Partial Public Class JOY_MB_FC_DevDesc
+    Implements IDevDesc
+
+    ''' <summary>
+    ''' Spreads one block of configuration registers over the settings screens. rcvBuf(0) holds the
+    ''' register at startAddress, rcvBuf(1) the next one, and so on. Registers without a matching
+    ''' Case are skipped. When a version or variant test fails, the register's control is left
+    ''' unchanged, so it can keep a value from an earlier read.
+    ''' </summary>
+    Sub AnalyzeConfiguration(ByVal startAddress As T_ADDRESS_CONFIGREG, ByVal numRegisters As Integer, ByRef rcvBuf() As UInt16)
+
+        ' With numRegisters of zero or less the loop body never runs and no control changes.
+        ' rcvBuf is only indexed for registers that have a Case, so a buffer shorter than
+        ' numRegisters throws an IndexOutOfRangeException only when such a register lies past its
+        ' end. For example, startAddress 30 with numRegisters 10 visits registers 30 to 39 and
+        ' reads rcvBuf(0) to rcvBuf(9).
+        For regIndex As Int32 = startAddress To startAddress + numRegisters - 1
+            ' Select Case runs only the first Case whose value matches. The numbered time channel
+            ' cases sit between enum cases, so an enum member above them that shares one of those
+            ' numbers takes the register. An enum member below them that shares a number never
+            ' runs for it.
+            Select Case regIndex
+                Case T_ADDRESS_CONFIGREG.UNITCODE
+                    uctlCommon1.WriteValueToCtrl(uctlCommon1.tbUnitCode, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.SOFTWARE_VERSION
+
+                    ' The firmware value is only displayed here. The version tests further down
+                    ' read g_swVersion, which this method never assigns, so reading this register
+                    ' does not change which of them pass.
+                    uctlCommon1.WriteValueToCtrl(uctlCommon1.tbFirmware, rcvBuf(regIndex - startAddress))
+
+                Case T_ADDRESS_CONFIGREG._6WV_RELAY_CONFIG
+                    ' This register carries two meanings. For the HC_6WV, HC_3AO_6WV and JOY_3AO
+                    ' variants it is the six-way valve type on the controller screen. Every other
+                    ' variant gets the same value as the location on the general screen.
+                    If T_SUBDEVICE.HC_6WV = g_subdevice Or T_SUBDEVICE.HC_3AO_6WV = g_subdevice Or T_SUBDEVICE.JOY_3AO = g_subdevice Then
+                        uctlController1.WriteValueToCtrl(uctlController1.cb6WvType, rcvBuf(regIndex - startAddress))
+                    Else
+                        uctlCommon1.WriteValueToCtrl(uctlCommon1.nudLocation, rcvBuf(regIndex - startAddress))
+                    End If
+                Case T_ADDRESS_CONFIGREG.LANGUAGE
+                    uctlCommon1.WriteValueToCtrl(uctlCommon1.cbLanguage, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.INTERNAL_TEMP_OFFSET
+                    uctlCommon1.WriteValueToCtrl(uctlCommon1.nudInternalSensorOffset, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.EXTERNAL_TEMP_OFFSET
+                    uctlCommon1.WriteValueToCtrl(uctlCommon1.nudExternalSensorOffset, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.UNITE_DES_TEMP
+                    uctlCommon1.WriteValueToCtrl(uctlCommon1.cbUnitTemperature, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.FORMAT_HEURE
+                    uctlCommon1.WriteValueToCtrl(uctlCommon1.cbFormatHour, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.FORMAT_DATE
+                    uctlCommon1.WriteValueToCtrl(uctlCommon1.cbFormatDate, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.DISPLAY_ME
+                    uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbShowMainScreen, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.DISPLAY_OPTION_1
+                    uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbFooterSymbol1, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.DISPLAY_OPTION_2
+                    uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbFooterSymbol2, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.DISPLAY_OPTION_3
+                    uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbFooterSymbol3, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.DISPLAY_OPTION_4
+                    uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbFooterSymbol4, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.DISPLAY_OPTION_5
+                    uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbFooterSymbol5, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.BACKLIGHT_LCD
+                    uctlDisplay1.WriteValueToCtrl(uctlDisplay1.nudBrightnessLCD, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.BACKLIGHT_RING
+                    uctlDisplay1.WriteValueToCtrl(uctlDisplay1.nudBrightnessRing, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.CONTROLLER_DEADBAND_TEMP
+                    uctlController1.WriteValueToCtrl(uctlController1.nudControllerDeadBand, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.ECO_DEADBAND
+                    uctlController1.WriteValueToCtrl(uctlController1.nudControllerDeadBandEco, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.STANDBY_TEMP
+                    uctlController1.WriteValueToCtrl(uctlController1.nudSetpointStandby, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.CONTROLLER_HYSTERESIS_TEMP
+                    uctlController1.WriteValueToCtrl(uctlController1.nudControllerHysteresis, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.ANTI_FREEZE_TEMP
+                    uctlController1.WriteValueToCtrl(uctlController1.nudFrostProtection, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.ANTI_HEAT_TEMP
+                    uctlController1.WriteValueToCtrl(uctlController1.nudHeatProtection, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.CONTROLLER_MODE
+                    uctlController1.WriteValueToCtrl(uctlController1.cbControllerModeAfterReset, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.VALUE_FANCONTROLS_SYNC
+                    uctlController1.WriteValueToCtrl(uctlController1.cbValveProtection, rcvBuf(regIndex - startAddress))
+
+                Case T_ADDRESS_CONFIGREG.NB_OF_SPEED
+                    uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.cbNrOfFanStages, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.SPEED_1_THRESHOLD
+                    ' Only g_subdevice 0 shows this register as the stage 1 fan threshold. Any
+                    ' other variant shows it as the maximum fan output at temperature. The stage 2
+                    ' and 3 thresholds below are shown for all variants.
+                    If g_subdevice = 0 Then
+                        uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFanStage1Treshold, rcvBuf(regIndex - startAddress))
+                    Else
+                        uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudMaxFanOutputAtTemperature, rcvBuf(regIndex - startAddress))
+                    End If
+
+                Case T_ADDRESS_CONFIGREG.SPEED_2_THRESHOLD
+                    uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFanStage2Treshold, rcvBuf(regIndex - startAddress))
+
+                Case T_ADDRESS_CONFIGREG.SPEED_3_THRESHOLD
+                    uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFanStage3Treshold, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.UNIVERSAL_INPUT_VALUE
+                    uctlCommon1.WriteValueToCtrl(uctlCommon1.cbUniversalInput, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.UNIVERSAL_INPUT_VALUE_230Vac
+                    uctlCommon1.WriteValueToCtrl(uctlCommon1.cb230VInput, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.SETPOINT_DEFAULT
+                    uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.nudSetPointAfterReset, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.SETPOINT_RANGE
+                    uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.nudSetPointRange, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.SETPOINT_STEP
+                    uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.nudSetPointStepRange, rcvBuf(regIndex - startAddress))
+                ' Time channel 1 starts here. Each channel is one text register followed by four
+                ' periods of five registers: start hour, start minute, setpoint, fan stage, eco
+                ' mode. A field's register is channel start + 1 + (period - 1) * 5 + field offset.
+                ' For example, channel 2, period 3, start hour is 55 + 1 + 10 + 0 = 66.
+                Case 34
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.txtTimeChannelText, rcvBuf(regIndex - startAddress))
+                Case 35
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudStartHourPeriod1, rcvBuf(regIndex - startAddress))
+                Case 36
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudStartMinutePeriod1, rcvBuf(regIndex - startAddress))
+                ' The fan stage case is listed before the setpoint case, but the registers run
+                ' setpoint (37) then fan stage (38), and the same holds in every period. Swapping
+                ' the two cases changes nothing, because each number appears only once in this
+                ' group.
+                Case 38
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.cbFanStagePeriod1, rcvBuf(regIndex - startAddress))
+                Case 37
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudSetPointPeriod1, rcvBuf(regIndex - startAddress))
+                Case 39
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.txtEcoModePeriod1, rcvBuf(regIndex - startAddress))
+                Case 40
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudStartHourPeriod2, rcvBuf(regIndex - startAddress))
+                Case 41
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudStartMinutePeriod2, rcvBuf(regIndex - startAddress))
+                Case 43
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.cbFanStagePeriod2, rcvBuf(regIndex - startAddress))
+                Case 42
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudSetPointPeriod2, rcvBuf(regIndex - startAddress))
+                Case 44
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.txtEcoModePeriod2, rcvBuf(regIndex - startAddress))
+                Case 45
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudStartHourPeriod3, rcvBuf(regIndex - startAddress))
+                Case 46
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudStartMinutePeriod3, rcvBuf(regIndex - startAddress))
+                Case 48
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.cbFanStagePeriod3, rcvBuf(regIndex - startAddress))
+                Case 47
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudSetPointPeriod3, rcvBuf(regIndex - startAddress))
+                Case 49
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.txtEcoModePeriod3, rcvBuf(regIndex - startAddress))
+                Case 50
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudStartHourPeriod4, rcvBuf(regIndex - startAddress))
+                Case 51
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudStartMinutePeriod4, rcvBuf(regIndex - startAddress))
+                Case 53
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.cbFanStagePeriod4, rcvBuf(regIndex - startAddress))
+                Case 52
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudSetPointPeriod4, rcvBuf(regIndex - startAddress))
+                Case 54
+                    uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.txtEcoModePeriod4, rcvBuf(regIndex - startAddress))
+                Case 55
+                    ' Channel 2 starts 21 registers after channel 1 (34 + 21 = 55) and uses the
+                    ' same layout.
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.txtTimeChannelText, rcvBuf(regIndex - startAddress))
+                Case 56
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudStartHourPeriod1, rcvBuf(regIndex - startAddress))
+                Case 57
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudStartMinutePeriod1, rcvBuf(regIndex - startAddress))
+                Case 59
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.cbFanStagePeriod1, rcvBuf(regIndex - startAddress))
+                Case 58
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudSetPointPeriod1, rcvBuf(regIndex - startAddress))
+                Case 60
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.txtEcoModePeriod1, rcvBuf(regIndex - startAddress))
+                Case 61
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudStartHourPeriod2, rcvBuf(regIndex - startAddress))
+                Case 62
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudStartMinutePeriod2, rcvBuf(regIndex - startAddress))
+                Case 64
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.cbFanStagePeriod2, rcvBuf(regIndex - startAddress))
+                Case 63
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudSetPointPeriod2, rcvBuf(regIndex - startAddress))
+                Case 65
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.txtEcoModePeriod2, rcvBuf(regIndex - startAddress))
+                Case 66
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudStartHourPeriod3, rcvBuf(regIndex - startAddress))
+                Case 67
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudStartMinutePeriod3, rcvBuf(regIndex - startAddress))
+                Case 69
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.cbFanStagePeriod3, rcvBuf(regIndex - startAddress))
+                Case 68
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudSetPointPeriod3, rcvBuf(regIndex - startAddress))
+                Case 70
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.txtEcoModePeriod3, rcvBuf(regIndex - startAddress))
+                Case 71
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudStartHourPeriod4, rcvBuf(regIndex - startAddress))
+                Case 72
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudStartMinutePeriod4, rcvBuf(regIndex - startAddress))
+                Case 74
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.cbFanStagePeriod4, rcvBuf(regIndex - startAddress))
+                Case 73
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudSetPointPeriod4, rcvBuf(regIndex - startAddress))
+                Case 75
+                    uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.txtEcoModePeriod4, rcvBuf(regIndex - startAddress))
+                Case 76
+                    ' Channel 3 starts at 55 + 21 = 76. Its last register, the period 4 eco mode,
+                    ' is 76 + 1 + 15 + 4 = 96.
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.txtTimeChannelText, rcvBuf(regIndex - startAddress))
+                Case 77
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudStartHourPeriod1, rcvBuf(regIndex - startAddress))
+                Case 78
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudStartMinutePeriod1, rcvBuf(regIndex - startAddress))
+                Case 80
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.cbFanStagePeriod1, rcvBuf(regIndex - startAddress))
+                Case 79
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudSetPointPeriod1, rcvBuf(regIndex - startAddress))
+                Case 81
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.txtEcoModePeriod1, rcvBuf(regIndex - startAddress))
+                Case 82
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudStartHourPeriod2, rcvBuf(regIndex - startAddress))
+                Case 83
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudStartMinutePeriod2, rcvBuf(regIndex - startAddress))
+                Case 85
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.cbFanStagePeriod2, rcvBuf(regIndex - startAddress))
+                Case 84
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudSetPointPeriod2, rcvBuf(regIndex - startAddress))
+                Case 86
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.txtEcoModePeriod2, rcvBuf(regIndex - startAddress))
+                Case 87
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudStartHourPeriod3, rcvBuf(regIndex - startAddress))
+                Case 88
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudStartMinutePeriod3, rcvBuf(regIndex - startAddress))
+                Case 90
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.cbFanStagePeriod3, rcvBuf(regIndex - startAddress))
+                Case 89
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudSetPointPeriod3, rcvBuf(regIndex - startAddress))
+                Case 91
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.txtEcoModePeriod3, rcvBuf(regIndex - startAddress))
+                Case 92
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudStartHourPeriod4, rcvBuf(regIndex - startAddress))
+                Case 93
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudStartMinutePeriod4, rcvBuf(regIndex - startAddress))
+                Case 95
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.cbFanStagePeriod4, rcvBuf(regIndex - startAddress))
+                Case 94
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudSetPointPeriod4, rcvBuf(regIndex - startAddress))
+                Case 96
+                    uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.txtEcoModePeriod4, rcvBuf(regIndex - startAddress))
+                ' These settings are shown for every firmware version and variant, unlike the
+                ' version-tested registers that follow.
+                Case T_ADDRESS_CONFIGREG.DAYLIGHT_SAVING_TIME
+                    uctlCommon1.WriteValueToCtrl(uctlCommon1.cbDaylightSaving, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.ASSIGNATION_SPEEDS
+                    uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.cbFanStageAssign, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.MAX_HEAT_LOAD_CHARACTERIZATION
+                    uctlCommon1.WriteValueToCtrl(uctlCommon1.cbMaxHeatLoad, rcvBuf(regIndex - startAddress))
+                Case T_ADDRESS_CONFIGREG.MAX_COOL_LOAD_CHARACTERIZATION
+                    uctlCommon1.WriteValueToCtrl(uctlCommon1.cbMaxCoolLoad, rcvBuf(regIndex - startAddress))
+                Case (T_ADDRESS_CONFIGREG.PROPORTIONAL_BAND_HEAT)
+                    ' From here on each register is shown only when g_swVersion is at least the
+                    ' named T_SW_VERSION. For older firmware the received value is dropped, not
+                    ' written as zero, so the control keeps whatever it held before.
+                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                        uctlController1.WriteValueToCtrl(uctlController1.nudProportionalBandHeat, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.RESET_TIME_HEAT)
+                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                        uctlController1.WriteValueToCtrl(uctlController1.nudResetTimeHeat, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.MIN_ACTUATING_VALUEHEAT)
+                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                        uctlController1.WriteValueToCtrl(uctlController1.nudMinActuatingValueHeat, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.MAX_ACTUATING_VALUE_HEAT)
+                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                        uctlController1.WriteValueToCtrl(uctlController1.nudMaxActuatingValueHeat, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.BEHAVIOUR_AO_HEAT)
+                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                        uctlController1.WriteValueToCtrl(uctlController1.cbActuatingValueBehaviour, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.PWM_CYCLE_TIME)
+                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                        uctlController1.WriteValueToCtrl(uctlController1.nudPwmCycleTime, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.CONTROL_FUNCTIONALITY_HEAT)
+                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                        uctlController1.WriteValueToCtrl(uctlController1.cbHeatControllerFunctionality, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.CONTROL_FUNCTIONALITY_COOL)
+                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                        uctlController1.WriteValueToCtrl(uctlController1.cbCoolControllerFunctionality, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.CONTROL_TYPE_FANCOIL)
+                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                        uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.cbFanCoilSteps, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.CONTROL_SPEED_MIN)
+                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                        uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFancoilMinimum, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.CONTROL_SPEED_MAX)
+                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                        uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFancoilMaximum, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.CONTROL_WARMUP_TIME)
+                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                        uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFancoilStartupTime, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.CONTROL_SETPOINT_POSSIBILITIES)
+                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                        uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbShowSetpointAdjustment, rcvBuf(regIndex - startAddress))
+                    End If
+                Case T_ADDRESS_CONFIGREG.KEY_CENTERCENTER
+                    ' The centre key setting is tested against SW_V14, which lies between the
+                    ' SW_V12 group above and the SW_V15 group below.
+                    If g_swVersion >= T_SW_VERSION.SW_V14 Then
+                        uctlKey1.WriteValueToCtrl(uctlKey1.cbKeyCenterCenter, rcvBuf(regIndex - startAddress))
+                    End If
+                    'device version 1.5
+                Case T_ADDRESS_CONFIGREG.CONTROL_MENU
+                    If g_swVersion >= T_SW_VERSION.SW_V15 Then
+                        uctlDisplay1.WriteValueToCtrl(uctlKey1.cbParamMenuEnable, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.PROPORTIONAL_BAND_COOL)
+                    If g_swVersion >= T_SW_VERSION.SW_V15 Then
+                        uctlController1.WriteValueToCtrl(uctlController1.nudProportionalBandCool, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.RESET_TIME_COOL)
+                    If g_swVersion >= T_SW_VERSION.SW_V15 Then
+                        uctlController1.WriteValueToCtrl(uctlController1.nudResetTimeCool, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.MIN_ACTUATING_VALUECOOL)
+                    If g_swVersion >= T_SW_VERSION.SW_V15 Then
+                        uctlController1.WriteValueToCtrl(uctlController1.nudMinActuatingValueCool, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.MAX_ACTUATING_VALUE_COOL)
+                    If g_swVersion >= T_SW_VERSION.SW_V15 Then
+                        uctlController1.WriteValueToCtrl(uctlController1.nudMaxActuatingValueCool, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.FAN_SWITCH_BEHAVIOUR)
+                    If g_swVersion >= T_SW_VERSION.SW_V15 Then
+                        uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudSwitchBehaviourFan, rcvBuf(regIndex - startAddress))
+                    End If
+                    'device version 1.6 
+                Case (T_ADDRESS_CONFIGREG.DEVICE_STATE_AFTER_RESET)
+                    If g_swVersion >= T_SW_VERSION.SW_V16 Then
+                        uctlCommon1.WriteValueToCtrl(uctlCommon1.cbDeviceStateAfterReset, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.VALUES_AFTER_RESET)
+                    If g_swVersion >= T_SW_VERSION.SW_V16 Then
+                        uctlCommon1.WriteValueToCtrl(uctlCommon1.cbValuesAfterReset, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.RELAY_DIRECTION_HEAT)
+                    If g_swVersion >= T_SW_VERSION.SW_V16 Then
+                        uctlController1.WriteValueToCtrl(uctlController1.cbHeatRelayDirection, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.RELAY_DIRECTION_COOL)
+                    If g_swVersion >= T_SW_VERSION.SW_V16 Then
+                        uctlController1.WriteValueToCtrl(uctlController1.cbCoolRelayDirection, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.KEY_FAN_AUTO)
+                    If g_swVersion >= T_SW_VERSION.SW_V16 Then
+                        uctlKey1.WriteValueToCtrl(uctlKey1.cbFanKeyAuto, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.SET_OFFSET_BEHAVIOUR)
+                    If g_swVersion >= T_SW_VERSION.SW_V16 Then
+                        uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.cbSetOffsetBehaviour, rcvBuf(regIndex - startAddress))
+                    End If
+                Case (T_ADDRESS_CONFIGREG.CONTEXT_OCCUPECO)
+                    If g_swVersion >= T_SW_VERSION.SW_V16 Then
+
+                        uctlCommon1.WriteValueToCtrl(uctlCommon1.cbOccupEcoContext, rcvBuf(regIndex - startAddress))
+                    End If
+
+            End Select
+        Next
+
+    End Sub
+
+End Class
