@@ -1,19 +1,8 @@
-Imports ModbusTCP.Modbus
-Imports ModbusTCP.Helpers
 Imports System.Xml.Serialization
 
 Partial Public Class JOY_MB_FC_DevDesc
     Implements IDevDesc
 
-    Dim uctlCommon1 As uctlCommon
-    Dim uctlDisplay1 As uctlDisplay
-    Dim uctlFanCoil1 As uctlFanCoil
-    Dim uctlController1 As uctlController
-    Dim uctlKey1 As uctlKey
-    Dim uctlTimeChannel1 As uctlTimeChannel
-    Dim uctlTimeChannel2 As uctlTimeChannel
-    Dim uctlTimeChannel3 As uctlTimeChannel
-    Dim uctlSetpoint1 As uctlSetpoint
 
 
     ''' <summary>
@@ -111,19 +100,19 @@ Partial Public Class JOY_MB_FC_DevDesc
     End Sub
 
     ''' <summary>
-    ''' Index 1 of cbUnitTemperature means Celsius and index 2 means Fahrenheit. Any other
+    ''' Index 0 of cbUnitTemperature means Celsius and index 1 means Fahrenheit. Any other
     ''' index, including -1 when nothing is chosen, leaves every limit unchanged. The Display
     ''' and Key panels get no limits here.
     ''' </summary>
     Public Sub SetAllLimitsToTemperatureUnit() Implements IDevDesc.SetAllLimitsToTemperatureUnit
-        If (uctlCommon1.cbUnitTemperature.SelectedIndex = 1) Then
+        If (uctlCommon1.cbUnitTemperature.SelectedIndex = 0) Then
             uctlCommon1.SetLimitsToCelsius()
             uctlController1.SetLimitsToCelsius()
             uctlFanCoil1.SetLimitsToCelsius()
             uctlSetpoint1.SetLimitsToCelsius()
             uctlTimeChannel1.SetLimitsToCelsius()
 
-        ElseIf (uctlCommon1.cbUnitTemperature.SelectedIndex = 2) Then
+        ElseIf (uctlCommon1.cbUnitTemperature.SelectedIndex = 1) Then
             uctlCommon1.SetLimitsToFahrenheit()
             uctlController1.SetLimitsToFahrenheit()
             uctlFanCoil1.SetLimitsToFahrenheit()
@@ -144,11 +133,11 @@ Partial Public Class JOY_MB_FC_DevDesc
 
 
         Select Case mode
-            Case ModbusTCP.e_connections.Analyse_config_Reg
+            Case T_REGISTER_ENUM.CONFIGREGS
                 AnalyzeConfiguration(startAddress, numRegisters, rcvBuf)
-            Case ModbusTCP.e_connections.Analyse_holding_Reg
+            Case T_REGISTER_ENUM.HOLDINGREGS
                 AnalyzeHolding(startAddress, numRegisters, rcvBuf)
-            Case ModbusTCP.e_connections.Analyse_input_Reg
+            Case T_REGISTER_ENUM.INPUTREGS
                 AnalyzeInputReg(startAddress, numRegisters, rcvBuf)
 
         End Select

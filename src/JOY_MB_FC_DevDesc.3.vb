@@ -20,16 +20,16 @@ Partial Public Class JOY_MB_FC_DevDesc
             ' numbers takes the register. An enum member below them that shares a number never
             ' runs for it.
             Select Case regIndex
-                Case T_ADDRESS_CONFIGREG.UNITCODE
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_DEVICE_CODING
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.tbUnitCode, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.SOFTWARE_VERSION
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FIRMWARE_VERSION
 
                     ' The firmware value is only displayed here. The version tests further down
                     ' read g_swVersion, which this method never assigns, so reading this register
                     ' does not change which of them pass.
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.tbFirmware, rcvBuf(regIndex - startAddress))
 
-                Case T_ADDRESS_CONFIGREG._6WV_RELAY_CONFIG
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_DEVICE_LOCATION
                     ' This register carries two meanings. For the HC_6WV, HC_3AO_6WV and JOY_3AO
                     ' variants it is the six-way valve type on the controller screen. Every other
                     ' variant gets the same value as the location on the general screen.
@@ -38,54 +38,54 @@ Partial Public Class JOY_MB_FC_DevDesc
                     Else
                         uctlCommon1.WriteValueToCtrl(uctlCommon1.nudLocation, rcvBuf(regIndex - startAddress))
                     End If
-                Case T_ADDRESS_CONFIGREG.LANGUAGE
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_LANGUAGE
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbLanguage, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.INTERNAL_TEMP_OFFSET
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_INTERNAL_SENSOR_OFFSET
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.nudInternalSensorOffset, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.EXTERNAL_TEMP_OFFSET
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_EXTERNAL_SENSOR_OFFSET
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.nudExternalSensorOffset, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.UNITE_DES_TEMP
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TEMPERATURE_UNIT
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbUnitTemperature, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.FORMAT_HEURE
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_HOUR_FORMAT
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbFormatHour, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.FORMAT_DATE
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_DATE_PRESENTATION
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbFormatDate, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.DISPLAY_ME
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SHOW_MAIN_SCREEN
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbShowMainScreen, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.DISPLAY_OPTION_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_LCD_FOOTER_SYMBOL_1
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbFooterSymbol1, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.DISPLAY_OPTION_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_LCD_FOOTER_SYMBOL_2
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbFooterSymbol2, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.DISPLAY_OPTION_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_LCD_FOOTER_SYMBOL_3
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbFooterSymbol3, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.DISPLAY_OPTION_4
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_LCD_FOOTER_SYMBOL_4
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbFooterSymbol4, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.DISPLAY_OPTION_5
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_LCD_FOOTER_SYMBOL_5
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbFooterSymbol5, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.BACKLIGHT_LCD
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_LCD_BRIGHTNESS
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.nudBrightnessLCD, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.BACKLIGHT_RING
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_RING_BRIGHTNESS
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.nudBrightnessRing, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.CONTROLLER_DEADBAND_TEMP
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SETPOINT_DEADBAND
                     uctlController1.WriteValueToCtrl(uctlController1.nudControllerDeadBand, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.ECO_DEADBAND
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SETPOINT_DEADBAND_ECO
                     uctlController1.WriteValueToCtrl(uctlController1.nudControllerDeadBandEco, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.STANDBY_TEMP
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SETPOINT_STANDBY
                     uctlController1.WriteValueToCtrl(uctlController1.nudSetpointStandby, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.CONTROLLER_HYSTERESIS_TEMP
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_CTR_HYSTERESIS
                     uctlController1.WriteValueToCtrl(uctlController1.nudControllerHysteresis, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.ANTI_FREEZE_TEMP
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SETPOINT_FROST_PROTECTION
                     uctlController1.WriteValueToCtrl(uctlController1.nudFrostProtection, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.ANTI_HEAT_TEMP
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SETPOINT_HEAT_PROTECTION
                     uctlController1.WriteValueToCtrl(uctlController1.nudHeatProtection, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.CONTROLLER_MODE
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_CTR_MODE
                     uctlController1.WriteValueToCtrl(uctlController1.cbControllerModeAfterReset, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.VALUE_FANCONTROLS_SYNC
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_CTR_VALVE_PROTECTION
                     uctlController1.WriteValueToCtrl(uctlController1.cbValveProtection, rcvBuf(regIndex - startAddress))
 
-                Case T_ADDRESS_CONFIGREG.NB_OF_SPEED
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_STAGES
                     uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.cbNrOfFanStages, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.SPEED_1_THRESHOLD
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_CTR_STAGE1_TRESHOLD
                     ' Only g_subdevice 0 shows this register as the stage 1 fan threshold. Any
                     ' other variant shows it as the maximum fan output at temperature. The stage 2
                     ' and 3 thresholds below are shown for all variants.
@@ -95,20 +95,20 @@ Partial Public Class JOY_MB_FC_DevDesc
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudMaxFanOutputAtTemperature, rcvBuf(regIndex - startAddress))
                     End If
 
-                Case T_ADDRESS_CONFIGREG.SPEED_2_THRESHOLD
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_CTR_STAGE2_TRESHOLD
                     uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFanStage2Treshold, rcvBuf(regIndex - startAddress))
 
-                Case T_ADDRESS_CONFIGREG.SPEED_3_THRESHOLD
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_CTR_STAGE3_TRESHOLD
                     uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFanStage3Treshold, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.UNIVERSAL_INPUT_VALUE
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_INPUT_POTENTIAL_FREE
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbUniversalInput, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.UNIVERSAL_INPUT_VALUE_230Vac
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_INPUT_230V
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cb230VInput, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.SETPOINT_DEFAULT
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SETPOINT_AFTER_RESET
                     uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.nudSetPointAfterReset, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.SETPOINT_RANGE
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SETPOINT_RANGE
                     uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.nudSetPointRange, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.SETPOINT_STEP
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SETPOINT_STEPRANGE
                     uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.nudSetPointStepRange, rcvBuf(regIndex - startAddress))
                 ' Time channel 1 starts here. Each channel is one text register followed by four
                 ' periods of five registers: start hour, start minute, setpoint, fan stage, eco
@@ -250,127 +250,127 @@ Partial Public Class JOY_MB_FC_DevDesc
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.txtEcoModePeriod4, rcvBuf(regIndex - startAddress))
                 ' These settings are shown for every firmware version and variant, unlike the
                 ' version-tested registers that follow.
-                Case T_ADDRESS_CONFIGREG.DAYLIGHT_SAVING_TIME
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_DAYLIGHT_SAVING
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbDaylightSaving, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.ASSIGNATION_SPEEDS
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_ASSIGNMENT
                     uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.cbFanStageAssign, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.MAX_HEAT_LOAD_CHARACTERIZATION
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MAX_LOAD_HEAT
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbMaxHeatLoad, rcvBuf(regIndex - startAddress))
-                Case T_ADDRESS_CONFIGREG.MAX_COOL_LOAD_CHARACTERIZATION
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MAX_LOAD_COOL
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbMaxCoolLoad, rcvBuf(regIndex - startAddress))
-                Case (T_ADDRESS_CONFIGREG.PROPORTIONAL_BAND_HEAT)
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_PROPORTIONAL_BAND_HEAT)
                     ' From here on each register is shown only when g_swVersion is at least the
-                    ' named T_SW_VERSION. For older firmware the received value is dropped, not
+                    ' named T_SW_VERSIONS. For older firmware the received value is dropped, not
                     ' written as zero, so the control keeps whatever it held before.
-                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudProportionalBandHeat, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.RESET_TIME_HEAT)
-                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_RESET_TIME_HEAT)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudResetTimeHeat, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MIN_ACTUATING_VALUEHEAT)
-                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_MIN_ACTUATING_VALUE_HEAT)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudMinActuatingValueHeat, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MAX_ACTUATING_VALUE_HEAT)
-                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_MAX_ACTUATING_VALUE_HEAT)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudMaxActuatingValueHeat, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.BEHAVIOUR_AO_HEAT)
-                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_MIN_ACTUATING_VALUE_BEHAVE)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.cbActuatingValueBehaviour, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.PWM_CYCLE_TIME)
-                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_PWM_CYCLE_TIME)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudPwmCycleTime, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.CONTROL_FUNCTIONALITY_HEAT)
-                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_HEAT_CONTROLLER_FUNCTIONALITY)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.cbHeatControllerFunctionality, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.CONTROL_FUNCTIONALITY_COOL)
-                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_COOL_CONTROLLER_FUNCTIONALITY)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.cbCoolControllerFunctionality, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.CONTROL_TYPE_FANCOIL)
-                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_STEPS)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.cbFanCoilSteps, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.CONTROL_SPEED_MIN)
-                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_MINIMUM)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFancoilMinimum, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.CONTROL_SPEED_MAX)
-                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_MAXIMUM)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFancoilMaximum, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.CONTROL_WARMUP_TIME)
-                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_START_UP_TIME)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFancoilStartupTime, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.CONTROL_SETPOINT_POSSIBILITIES)
-                    If g_swVersion >= T_SW_VERSION.SW_V12 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_SHOW_SETPOINT_ADJUSTMENT)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbShowSetpointAdjustment, rcvBuf(regIndex - startAddress))
                     End If
-                Case T_ADDRESS_CONFIGREG.KEY_CENTERCENTER
-                    ' The centre key setting is tested against SW_V14, which lies between the
-                    ' SW_V12 group above and the SW_V15 group below.
-                    If g_swVersion >= T_SW_VERSION.SW_V14 Then
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_KEY_CENTER_CENTER_SF
+                    ' The centre key setting is tested against VERSION_1_3_x, which lies between the
+                    ' VERSION_1_1_x group above and the VERSION_1_4_x group below.
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_3_x Then
                         uctlKey1.WriteValueToCtrl(uctlKey1.cbKeyCenterCenter, rcvBuf(regIndex - startAddress))
                     End If
                     'device version 1.5
-                Case T_ADDRESS_CONFIGREG.CONTROL_MENU
-                    If g_swVersion >= T_SW_VERSION.SW_V15 Then
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_PARAM_MENU_ENABLE
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_4_x Then
                         uctlDisplay1.WriteValueToCtrl(uctlKey1.cbParamMenuEnable, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.PROPORTIONAL_BAND_COOL)
-                    If g_swVersion >= T_SW_VERSION.SW_V15 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_PROPORTIONAL_BAND_COOL)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_4_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudProportionalBandCool, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.RESET_TIME_COOL)
-                    If g_swVersion >= T_SW_VERSION.SW_V15 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_RESET_TIME_COOL)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_4_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudResetTimeCool, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MIN_ACTUATING_VALUECOOL)
-                    If g_swVersion >= T_SW_VERSION.SW_V15 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_MIN_ACTUATING_VALUE_COOL)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_4_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudMinActuatingValueCool, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MAX_ACTUATING_VALUE_COOL)
-                    If g_swVersion >= T_SW_VERSION.SW_V15 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_MAX_ACTUATING_VALUE_COOL)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_4_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudMaxActuatingValueCool, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.FAN_SWITCH_BEHAVIOUR)
-                    If g_swVersion >= T_SW_VERSION.SW_V15 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_SWITCH_BEHAVIOUR_FAN)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_4_x Then
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudSwitchBehaviourFan, rcvBuf(regIndex - startAddress))
                     End If
                     'device version 1.6 
-                Case (T_ADDRESS_CONFIGREG.DEVICE_STATE_AFTER_RESET)
-                    If g_swVersion >= T_SW_VERSION.SW_V16 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_STATE_AFTER_RESET)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_5_x Then
                         uctlCommon1.WriteValueToCtrl(uctlCommon1.cbDeviceStateAfterReset, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.VALUES_AFTER_RESET)
-                    If g_swVersion >= T_SW_VERSION.SW_V16 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_VALUES_AFTER_RESET)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_5_x Then
                         uctlCommon1.WriteValueToCtrl(uctlCommon1.cbValuesAfterReset, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.RELAY_DIRECTION_HEAT)
-                    If g_swVersion >= T_SW_VERSION.SW_V16 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_HEAT_RELAY_DIRECTION)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_5_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.cbHeatRelayDirection, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.RELAY_DIRECTION_COOL)
-                    If g_swVersion >= T_SW_VERSION.SW_V16 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_COOL_RELAY_DIRECTION)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_5_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.cbCoolRelayDirection, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.KEY_FAN_AUTO)
-                    If g_swVersion >= T_SW_VERSION.SW_V16 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_FAN_KEY_AUTO)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_5_x Then
                         uctlKey1.WriteValueToCtrl(uctlKey1.cbFanKeyAuto, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.SET_OFFSET_BEHAVIOUR)
-                    If g_swVersion >= T_SW_VERSION.SW_V16 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_OFFSET_BEHAVIOUR)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_5_x Then
                         uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.cbSetOffsetBehaviour, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.CONTEXT_OCCUPECO)
-                    If g_swVersion >= T_SW_VERSION.SW_V16 Then
+                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_OCCUPIED_ECO_CONTEXT)
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_5_x Then
 
                         uctlCommon1.WriteValueToCtrl(uctlCommon1.cbOccupEcoContext, rcvBuf(regIndex - startAddress))
                     End If

@@ -21,53 +21,53 @@ Partial Public Class JOY_MB_FC_DevDesc
     Public Sub AnalyzeHolding(startAddress As T_ADDRESS_HOLDINGREG, numRegisters As Integer, ByRef rcvBuf As UShort())
         For i As Integer = startAddress To CInt(startAddress) + numRegisters - 1
             Select Case i
-                Case T_ADDRESS_HOLDINGREG.HM_SETPOINT_BASE
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_SETPOINT_BASE
                     uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.nudSetPointBaseInput, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_HOLDINGREG.HM_SETPOINT_OFFSET
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_SETPOINT_OFFSET
                     uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.nudSetPointOffsetInput, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_HOLDINGREG.HM_INPUT
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_OCCUPANCY
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbOccupancyInput, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_HOLDINGREG.HM_DEW_POINT
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DEWPOINT
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbDewpointInput, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_HOLDINGREG.HM_INPUT_ENERGY_HOLD_OFF
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_WINDOW
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbEnergyHoldOffInput, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_HOLDINGREG.HM_CONTROLLER_CHANGEOVER
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_CHANGEOVER
                     uctlController1.WriteValueToCtrl(uctlController1.cbChangeOverInput, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_HOLDINGREG.HM_WINDOW
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DEVICE_STATE
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbDeviceState, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_HOLDINGREG.HM_KEY_LOCK
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_KEYLOCK
                     uctlKey1.WriteValueToCtrl(uctlKey1.cbLockKeys, rcvBuf(i - startAddress))
                     Exit Select
 
-                Case T_ADDRESS_HOLDINGREG.HM_DISPLAY_ALARM
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_ALARM
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbxAlarm, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_HOLDINGREG.HM_DISPLAY_HOUR
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_TIME_HOUR
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.nudHour, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_HOLDINGREG.HM_DISPLAY_MINUTE
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_TIME_MINUTE
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.nudMinute, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_HOLDINGREG.HM_DISPLAY_DAY
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DATE_DAY
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.nudDay, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_HOLDINGREG.HM_DISPLAY_MONTH
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DATE_MONTH
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.nudMonth, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_HOLDINGREG.HM_DISPLAY_YEAR
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DATE_YEAR
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.nudYear, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_HOLDINGREG.HM_FAN_MODE_INPUT
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_HEAT_COOL
                     uctlController1.WriteValueToCtrl(uctlController1.cbControllerModeInput, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_HOLDINGREG.HM_FAN_STAGE_INPUT
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_FANCOIL
                     ' Three-stage fan coils and the 6WV variants show the fan stage in a combo
                     ' box. All other subdevices use the numeric EC fan control instead.
                     If g_subdevice = T_SUBDEVICE.THREE_STAGES_FANCOIL Or g_subdevice = T_SUBDEVICE.HC_6WV Or g_subdevice = T_SUBDEVICE.HC_3AO_6WV Then
@@ -76,14 +76,14 @@ Partial Public Class JOY_MB_FC_DevDesc
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFanStageInputEC, rcvBuf(i - startAddress))
                     End If
                     Exit Select
-                Case T_ADDRESS_HOLDINGREG.HM_JOY_3AO_ACTUATING_OUTPUT_HEAT
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_HEAT_OUTPUT
                     ' This output register is shown only for the 3AO subdevices. For any other
                     ' subdevice the received value is read and then dropped.
                     If g_subdevice = T_SUBDEVICE.JOY_3AO Or g_subdevice = T_SUBDEVICE.HC_3AO_6WV Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudDefaultHeatOutput, rcvBuf(i - startAddress))
                     End If
                     Exit Select
-                Case T_ADDRESS_HOLDINGREG.HM_JOY_3AO_ACTUATING_OUTPUT_COOL
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_COOL_OUTPUT
                     If g_subdevice = T_SUBDEVICE.JOY_3AO Or g_subdevice = T_SUBDEVICE.HC_3AO_6WV Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudDefaultCoolOutput, rcvBuf(i - startAddress))
                     End If
@@ -99,36 +99,36 @@ Partial Public Class JOY_MB_FC_DevDesc
     Public Sub AnalyzeInputReg(startAddress As T_ADDRESS_INPUTREG, numRegisters As Integer, ByRef rcvBuf As UShort())
         For i As Integer = startAddress To CInt(startAddress) + numRegisters - 1
             Select Case i
-                Case T_ADDRESS_INPUTREG.IR_SETPOINT_HEAT_VALUE
+                Case T_ADDRESS_INPUTREG.MB_IR_REGOS_SETPOINT_HEAT
                     ' The setpoint is shown on both the setpoint page and the controller page, so
                     ' both pages show the same reading.
                     uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.lblSetPointHeatValue, rcvBuf(i - startAddress))
                     uctlController1.WriteValueToCtrl(uctlController1.lblSetpointHeatValue, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_INPUTREG.IR_SETPOINT_COOL_VALUE
+                Case T_ADDRESS_INPUTREG.MB_IR_REGOS_SETPOINT_COOL
                     uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.lblSetPointCoolValue, rcvBuf(i - startAddress))
                     uctlController1.WriteValueToCtrl(uctlController1.lblSetpointCoolValue, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_INPUTREG.IR_SETPOINT_OFFSET_VALUE
+                Case T_ADDRESS_INPUTREG.MB_IR_REGOS_SETPOINT_OFFSET
                     uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.lblSetPointOffsetValue, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_INPUTREG.IR_ACTUAL_TEMPERATURE_INTERN
+                Case T_ADDRESS_INPUTREG.MB_IR_REGOS_SENSOR_INTERN
                     ' The internal temperature is written to two pages for the same reason. The
                     ' external one below is handled the same way.
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.lblTemperatureInternValue, rcvBuf(i - startAddress))
                     uctlController1.WriteValueToCtrl(uctlController1.lblActualValueIntern, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_INPUTREG.IR_ACTUAL_TEMPERATURE_EXTERN
+                Case T_ADDRESS_INPUTREG.MB_IR_REGOS_SENSOR_EXTERN
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.lblTemperatureExternValue, rcvBuf(i - startAddress))
                     uctlController1.WriteValueToCtrl(uctlController1.lblActualValueExtern, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_INPUTREG.IR_ACTUATING_OUTPUT_HEAT
+                Case T_ADDRESS_INPUTREG.MB_IR_REGOS_OUTPUT_HEATING
                     uctlController1.WriteValueToCtrl(uctlController1.lblControllerHeatValue, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_INPUTREG.IR_ACTUATING_OUTPUT_COOL
+                Case T_ADDRESS_INPUTREG.MB_IR_REGOS_OUTPUT_COOLING
                     uctlController1.WriteValueToCtrl(uctlController1.lblControllerCoolValue, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_INPUTREG.IR_FAN_STAGE_VALUE
+                Case T_ADDRESS_INPUTREG.MB_IR_REGOS_OUTPUT_FANCOIL
                     ' For the 6WV subdevices this register is shown as the 6-way valve output on
                     ' the controller page. For all other subdevices it is shown as the fan stage.
                     If T_SUBDEVICE.HC_6WV = g_subdevice Or g_subdevice = T_SUBDEVICE.HC_3AO_6WV Or g_subdevice = T_SUBDEVICE.HC_3AO_6WV Then
@@ -137,22 +137,22 @@ Partial Public Class JOY_MB_FC_DevDesc
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.lblFanStageValue, rcvBuf(i - startAddress))
                     End If
                     Exit Select
-                Case T_ADDRESS_INPUTREG.IR_INPUT_1_VALUE
+                Case T_ADDRESS_INPUTREG.MB_IR_REGOS_INPUT_POTENTIAL_FREE
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.lblInput1Value, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_INPUTREG.IR_230V_INPUT_VALUE
+                Case T_ADDRESS_INPUTREG.MB_IR_REGOS_INPUT_230V
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.lbl230VInputValue, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_INPUTREG.IR_OCCUPANCY_VALUE
+                Case T_ADDRESS_INPUTREG.MB_IR_REGOS_OCCUPANCY
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.lblOccupancyValue, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_INPUTREG.IR_DEW_POINT_VALUE
+                Case T_ADDRESS_INPUTREG.MB_IR_REGOS_DEWPOINT
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.lblDewPointValue, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_INPUTREG.IR_WINDOW_CONTACT_VALUE
+                Case T_ADDRESS_INPUTREG.MB_IR_REGOS_WINDOW
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.lblWindowContactValue, rcvBuf(i - startAddress))
                     Exit Select
-                Case T_ADDRESS_INPUTREG.IR_ACTUATING_VALUE
+                Case T_ADDRESS_INPUTREG.MB_IR_REGOS_CTR_Y
                     ' This register is shown only when g_swVersion is 2 or higher. For lower
                     ' versions the received value is ignored and the label is left unchanged. The
                     ' controller mode register below follows the same rule.
@@ -160,7 +160,7 @@ Partial Public Class JOY_MB_FC_DevDesc
                         uctlController1.WriteValueToCtrl(uctlController1.lblActuatingValue, rcvBuf(i - startAddress))
                     End If
                     Exit Select
-                Case T_ADDRESS_INPUTREG.IR_CONTROLLER_MODE_VALUE
+                Case T_ADDRESS_INPUTREG.MB_IR_REGOS_CTR_STATE
                     If g_swVersion >= 2 Then
                         uctlController1.WriteValueToCtrl(uctlController1.lblControllerModeValue, rcvBuf(i - startAddress))
                     End If

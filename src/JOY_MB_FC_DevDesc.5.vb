@@ -13,295 +13,295 @@ Partial Public Class JOY_MB_FC_DevDesc
         Dim retval(numRegisters - 1) As UShort
         For i As Integer = startAddress To startAddress + numRegisters - 1
             Select Case i
-                Case T_ADDRESS_CONFIGREG.ADR_UNIT_CODE
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_DEVICE_CODING
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.tbUnitCode)
-                Case T_ADDRESS_CONFIGREG.ADR_FIRMWARE_VERSION
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FIRMWARE_VERSION
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.tbFirmware)
-                Case T_ADDRESS_CONFIGREG.ADR_WV_TYPE_OR_MODBUS_LOCATION
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_DEVICE_LOCATION
                     If (base.g_subdevice = base.T_SUBDEVICE.HC_6WV) Or (base.g_subdevice = base.T_SUBDEVICE.HC_3AO_6WV) Or (base.g_subdevice = base.T_SUBDEVICE.JOY_3AO) Then
                         retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cb6WvType)
                     Else
                         retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.nudLocation)
                     End If
-                Case T_ADDRESS_CONFIGREG.ADR_DEFAULT_LANGUAGE
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_LANGUAGE
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbLanguage)
-                Case T_ADDRESS_CONFIGREG.ADR_INT_TEMP_OFFSET
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_INTERNAL_SENSOR_OFFSET
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.nudInternalSensorOffset)
-                Case T_ADDRESS_CONFIGREG.ADR_EXT_TEMP_OFFSET
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_EXTERNAL_SENSOR_OFFSET
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.nudExternalSensorOffset)
-                Case T_ADDRESS_CONFIGREG.ADR_TEMP_UNIT
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TEMPERATURE_UNIT
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbUnitTemperature)
-                Case T_ADDRESS_CONFIGREG.ADR_TIME_FORMAT
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_HOUR_FORMAT
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbFormatHour)
-                Case T_ADDRESS_CONFIGREG.ADR_DATE_FORMAT
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_DATE_PRESENTATION
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbFormatDate)
-                Case T_ADDRESS_CONFIGREG.ADR_BACKLIGHT_MODE
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SHOW_MAIN_SCREEN
                     retval(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.cbShowMainScreen)
-                Case T_ADDRESS_CONFIGREG.ADR_FIRST_ICON
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_LCD_FOOTER_SYMBOL_1
                     retval(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.cbFooterSymbol1)
-                Case T_ADDRESS_CONFIGREG.ADR_SECOND_ICON
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_LCD_FOOTER_SYMBOL_2
                     retval(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.cbFooterSymbol2)
-                Case T_ADDRESS_CONFIGREG.ADR_THIRD_ICON
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_LCD_FOOTER_SYMBOL_3
                     retval(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.cbFooterSymbol3)
-                Case T_ADDRESS_CONFIGREG.ADR_FOURTH_ICON
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_LCD_FOOTER_SYMBOL_4
                     retval(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.cbFooterSymbol4)
-                Case T_ADDRESS_CONFIGREG.ADR_FIFTH_ICON
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_LCD_FOOTER_SYMBOL_5
                     retval(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.cbFooterSymbol5)
-                Case T_ADDRESS_CONFIGREG.ADR_LCD_BRIGHTNESS
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_LCD_BRIGHTNESS
                     retval(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudBrightnessLCD)
-                Case T_ADDRESS_CONFIGREG.ADR_RING_BRIGHTNESS
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_RING_BRIGHTNESS
                     retval(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudBrightnessRing)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_DEAD_BAND
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SETPOINT_DEADBAND
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudControllerDeadBand)
-                Case T_ADDRESS_CONFIGREG.ADR_ECO_SETPOINT_DEAD_BAND
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SETPOINT_DEADBAND_ECO
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudControllerDeadBandEco)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_STANDBY
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SETPOINT_STANDBY
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudSetpointStandby)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_HYSTERESIS
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_CTR_HYSTERESIS
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudControllerHysteresis)
-                Case T_ADDRESS_CONFIGREG.ADR_FROST_PROTECTION_TEMP
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SETPOINT_FROST_PROTECTION
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudFrostProtection)
-                Case T_ADDRESS_CONFIGREG.ADR_HEAT_PROTECTION_TEMP
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SETPOINT_HEAT_PROTECTION
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudHeatProtection)
-                Case T_ADDRESS_CONFIGREG.ADR_CONTROLLER_MODE_AFTER_RESET
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_CTR_MODE
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbControllerModeAfterReset)
-                Case T_ADDRESS_CONFIGREG.ADR_VALVE_PROTECTION
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_CTR_VALVE_PROTECTION
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbValveProtection)
-                Case T_ADDRESS_CONFIGREG.ADR_NUMBER_FAN_STAGES
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_STAGES
                     retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.cbNrOfFanStages)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_STAGE1_BAND_OR_MAX_FAN_OUTPUT_TEMPERATURE
-                    If base.g_subdevice = base.T_SUBDEVICE.HYDRONIC Then
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_CTR_STAGE1_TRESHOLD
+                    If base.g_subdevice = T_SUBDEVICE.THREE_STAGES_FANCOIL Then
                         retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudFanStage1Treshold)
                     Else
                         retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudMaxFanOutputAtTemperature)
                     End If
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_STAGE2_BAND
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_CTR_STAGE2_TRESHOLD
                     retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudFanStage2Treshold)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_STAGE3_BAND
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_CTR_STAGE3_TRESHOLD
                     retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudFanStage3Treshold)
-                Case T_ADDRESS_CONFIGREG.ADR_UNIVERSAL_INPUT
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_INPUT_POTENTIAL_FREE
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbUniversalInput)
-                Case T_ADDRESS_CONFIGREG.ADR_230V_INPUT
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_INPUT_230V
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cb230VInput)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_AFTER_RESET
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SETPOINT_AFTER_RESET
                     retval(i - startAddress) = uctlSetpoint1.ReadValueFromCtrl(uctlSetpoint1.nudSetPointAfterReset)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_RANGE
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SETPOINT_RANGE
                     retval(i - startAddress) = uctlSetpoint1.ReadValueFromCtrl(uctlSetpoint1.nudSetPointRange)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_STEP
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SETPOINT_STEPRANGE
                     retval(i - startAddress) = uctlSetpoint1.ReadValueFromCtrl(uctlSetpoint1.nudSetPointStepRange)
-                Case T_ADDRESS_CONFIGREG.ADR_TIME_CHANNEL1_TEXT
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_WEEKDAYMASK
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.txtTimeChannelText)
-                Case T_ADDRESS_CONFIGREG.ADR_HOUR_PERIOD_1_CH_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_1_STARTHOUR
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.nudStartHourPeriod1)
-                Case T_ADDRESS_CONFIGREG.ADR_MINUTES_PERIOD_1_CH_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_1_STARTMINUTE
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.nudStartMinutePeriod1)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_STAGE_1_CH
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_1_FANCOIL
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.cbFanStagePeriod1)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_OFFSET_PERIOD_1_CH_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_1_SETPT_HEAT
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.nudSetPointPeriod1)
-                Case T_ADDRESS_CONFIGREG.ADR_ECO_AS_OCCUP_PERIOD1_CH_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_1_ECO_MODE
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.txtEcoModePeriod1)
-                Case T_ADDRESS_CONFIGREG.ADR_HOUR_PERIOD_2_CH_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_2_STARTHOUR
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.nudStartHourPeriod2)
-                Case T_ADDRESS_CONFIGREG.ADR_MINUTES_PERIOD_2_CH_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_2_STARTMINUTE
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.nudStartMinutePeriod2)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_STAGE_2_CH
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_2_FANCOIL
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.cbFanStagePeriod2)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_OFFSET_PERIOD_2_CH_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_2_SETPT_HEAT
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.nudSetPointPeriod2)
-                Case T_ADDRESS_CONFIGREG.ADR_ECO_AS_OCCUP_PERIOD2_CH_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_2_ECO_MODE
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.txtEcoModePeriod2)
-                Case T_ADDRESS_CONFIGREG.ADR_HOUR_PERIOD_3_CH_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_3_STARTHOUR
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.nudStartHourPeriod3)
-                Case T_ADDRESS_CONFIGREG.ADR_MINUTES_PERIOD_3_CH_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_3_STARTMINUTE
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.nudStartMinutePeriod3)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_STAGE_3_CH
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_3_FANCOIL
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.cbFanStagePeriod3)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_OFFSET_PERIOD_3_CH_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_3_SETPT_HEAT
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.nudSetPointPeriod3)
-                Case T_ADDRESS_CONFIGREG.ADR_ECO_AS_OCCUP_PERIOD3_CH_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_3_ECO_MODE
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.txtEcoModePeriod3)
-                Case T_ADDRESS_CONFIGREG.ADR_HOUR_PERIOD_4_CH_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_4_STARTHOUR
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.nudStartHourPeriod4)
-                Case T_ADDRESS_CONFIGREG.ADR_MINUTES_PERIOD_4_CH_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_4_STARTMINUTE
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.nudStartMinutePeriod4)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_STAGE_4_CH
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_4_FANCOIL
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.cbFanStagePeriod4)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_OFFSET_PERIOD_4_CH_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_4_SETPT_HEAT
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.nudSetPointPeriod4)
-                Case T_ADDRESS_CONFIGREG.ADR_ECO_AS_OCCUP_PERIOD4_CH_1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_4_ECO_MODE
                     retval(i - startAddress) = uctlTimeChannel1.ReadValueFromCtrl(uctlTimeChannel1.txtEcoModePeriod4)
-                Case T_ADDRESS_CONFIGREG.ADR_TIME_CHANNEL2_TEXT
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_WEEKDAYMASK
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.txtTimeChannelText)
-                Case T_ADDRESS_CONFIGREG.ADR_HOUR_PERIOD_1_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_1_STARTHOUR
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.nudStartHourPeriod1)
-                Case T_ADDRESS_CONFIGREG.ADR_MINUTES_PERIOD_1_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_1_STARTMINUTE
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.nudStartMinutePeriod1)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_STAGE_1_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_1_FANCOIL
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.cbFanStagePeriod1)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_OFFSET_PERIOD_1_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_1_SETPT_HEAT
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.nudSetPointPeriod1)
-                Case T_ADDRESS_CONFIGREG.ADR_ECO_AS_OCCUP_PERIOD1_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_1_ECO_MODE
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.txtEcoModePeriod1)
-                Case T_ADDRESS_CONFIGREG.ADR_HOUR_PERIOD_2_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_2_STARTHOUR
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.nudStartHourPeriod2)
-                Case T_ADDRESS_CONFIGREG.ADR_MINUTES_PERIOD_2_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_2_STARTMINUTE
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.nudStartMinutePeriod2)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_STAGE_2_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_2_FANCOIL
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.cbFanStagePeriod2)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_OFFSET_PERIOD_2_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_2_SETPT_HEAT
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.nudSetPointPeriod2)
-                Case T_ADDRESS_CONFIGREG.ADR_ECO_AS_OCCUP_PERIOD2_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_2_ECO_MODE
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.txtEcoModePeriod2)
-                Case T_ADDRESS_CONFIGREG.ADR_HOUR_PERIOD_3_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_3_STARTHOUR
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.nudStartHourPeriod3)
-                Case T_ADDRESS_CONFIGREG.ADR_MINUTES_PERIOD_3_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_3_STARTMINUTE
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.nudStartMinutePeriod3)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_STAGE_3_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_3_FANCOIL
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.cbFanStagePeriod3)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_OFFSET_PERIOD_3_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_3_SETPT_HEAT
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.nudSetPointPeriod3)
-                Case T_ADDRESS_CONFIGREG.ADR_ECO_AS_OCCUP_PERIOD3_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_3_ECO_MODE
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.txtEcoModePeriod3)
-                Case T_ADDRESS_CONFIGREG.ADR_HOUR_PERIOD_4_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_4_STARTHOUR
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.nudStartHourPeriod4)
-                Case T_ADDRESS_CONFIGREG.ADR_MINUTES_PERIOD_4_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_4_STARTMINUTE
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.nudStartMinutePeriod4)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_STAGE_4_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_4_FANCOIL
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.cbFanStagePeriod4)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_OFFSET_PERIOD_4_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_4_SETPT_HEAT
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.nudSetPointPeriod4)
-                Case T_ADDRESS_CONFIGREG.ADR_ECO_AS_OCCUP_PERIOD4_CH_2
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_4_ECO_MODE
                     retval(i - startAddress) = uctlTimeChannel2.ReadValueFromCtrl(uctlTimeChannel2.txtEcoModePeriod4)
-                Case T_ADDRESS_CONFIGREG.ADR_TIME_CHANNEL3_TEXT
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_WEEKDAYMASK
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.txtTimeChannelText)
-                Case T_ADDRESS_CONFIGREG.ADR_HOUR_PERIOD_1_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_1_STARTHOUR
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.nudStartHourPeriod1)
-                Case T_ADDRESS_CONFIGREG.ADR_MINUTES_PERIOD_1_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_1_STARTMINUTE
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.nudStartMinutePeriod1)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_STAGE_1_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_1_FANCOIL
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.cbFanStagePeriod1)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_OFFSET_PERIOD_1_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_1_SETPT_HEAT
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.nudSetPointPeriod1)
-                Case T_ADDRESS_CONFIGREG.ADR_ECO_AS_OCCUP_PERIOD1_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_1_ECO_MODE
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.txtEcoModePeriod1)
-                Case T_ADDRESS_CONFIGREG.ADR_HOUR_PERIOD_2_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_2_STARTHOUR
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.nudStartHourPeriod2)
-                Case T_ADDRESS_CONFIGREG.ADR_MINUTES_PERIOD_2_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_2_STARTMINUTE
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.nudStartMinutePeriod2)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_STAGE_2_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_2_FANCOIL
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.cbFanStagePeriod2)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_OFFSET_PERIOD_2_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_2_SETPT_HEAT
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.nudSetPointPeriod2)
-                Case T_ADDRESS_CONFIGREG.ADR_ECO_AS_OCCUP_PERIOD2_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_2_ECO_MODE
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.txtEcoModePeriod2)
-                Case T_ADDRESS_CONFIGREG.ADR_HOUR_PERIOD_3_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_3_STARTHOUR
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.nudStartHourPeriod3)
-                Case T_ADDRESS_CONFIGREG.ADR_MINUTES_PERIOD_3_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_3_STARTMINUTE
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.nudStartMinutePeriod3)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_STAGE_3_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_3_FANCOIL
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.cbFanStagePeriod3)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_OFFSET_PERIOD_3_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_3_SETPT_HEAT
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.nudSetPointPeriod3)
-                Case T_ADDRESS_CONFIGREG.ADR_ECO_AS_OCCUP_PERIOD3_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_3_ECO_MODE
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.txtEcoModePeriod3)
-                Case T_ADDRESS_CONFIGREG.ADR_HOUR_PERIOD_4_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_4_STARTHOUR
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.nudStartHourPeriod4)
-                Case T_ADDRESS_CONFIGREG.ADR_MINUTES_PERIOD_4_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_4_STARTMINUTE
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.nudStartMinutePeriod4)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_STAGE_4_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_4_FANCOIL
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.cbFanStagePeriod4)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_OFFSET_PERIOD_4_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_4_SETPT_HEAT
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.nudSetPointPeriod4)
-                Case T_ADDRESS_CONFIGREG.ADR_ECO_AS_OCCUP_PERIOD4_CH_3
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_4_ECO_MODE
                     retval(i - startAddress) = uctlTimeChannel3.ReadValueFromCtrl(uctlTimeChannel3.txtEcoModePeriod4)
-                Case T_ADDRESS_CONFIGREG.ADR_DAY_LIGHT_SAVING
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_DAYLIGHT_SAVING
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbDaylightSaving)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_STAGE_ASSIGN_1_CH1
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_ASSIGNMENT
                     retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.cbFanStageAssign)
-                Case T_ADDRESS_CONFIGREG.ADR_MAX_HEAT_LOAD
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MAX_LOAD_HEAT
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbMaxHeatLoad)
-                Case T_ADDRESS_CONFIGREG.ADR_MAX_COOL_LOAD
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MAX_LOAD_COOL
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbMaxCoolLoad)
-                Case T_ADDRESS_CONFIGREG.ADR_PROPORTIONAL_BAND_HEAT
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_PROPORTIONAL_BAND_HEAT
                     If base.g_swVersion < 2 Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudProportionalBandHeat)
-                Case T_ADDRESS_CONFIGREG.ADR_RESET_TIME_HEAT
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_RESET_TIME_HEAT
                     If base.g_swVersion < 2 Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudResetTimeHeat)
-                Case T_ADDRESS_CONFIGREG.ADR_MIN_ACTUATING_VALUE_HEAT
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MIN_ACTUATING_VALUE_HEAT
                     If base.g_swVersion < 2 Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudMinActuatingValueHeat)
-                Case T_ADDRESS_CONFIGREG.ADR_MAX_ACTUATING_VALUE_HEAT
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MAX_ACTUATING_VALUE_HEAT
                     If base.g_swVersion < 2 Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudMaxActuatingValueHeat)
-                Case T_ADDRESS_CONFIGREG.ADR_ACTUATING_VALUE_BEHAVIOUR
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MIN_ACTUATING_VALUE_BEHAVE
                     If base.g_swVersion < 2 Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbActuatingValueBehaviour)
-                Case T_ADDRESS_CONFIGREG.ADR_PWM_CYCLE_TIME
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_PWM_CYCLE_TIME
                     If base.g_swVersion < 2 Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudPwmCycleTime)
-                Case T_ADDRESS_CONFIGREG.ADR_HEAT_CONTROLLER_FUNCTIONALITY
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_HEAT_CONTROLLER_FUNCTIONALITY
                     If base.g_swVersion < 2 Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbHeatControllerFunctionality)
-                Case T_ADDRESS_CONFIGREG.ADR_COOL_CONTROLLER_FUNCTIONALITY
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_COOL_CONTROLLER_FUNCTIONALITY
                     If base.g_swVersion < 2 Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbCoolControllerFunctionality)
-                Case T_ADDRESS_CONFIGREG.ADR_FANCOIL_STEPS
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_STEPS
                     If base.g_swVersion < 2 Then Continue For
                     retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.cbFanCoilSteps)
-                Case T_ADDRESS_CONFIGREG.ADR_FANCOIL_MINIMUM_VALUE
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_MINIMUM
                     If base.g_swVersion < 2 Then Continue For
                     retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudFancoilMinimum)
-                Case T_ADDRESS_CONFIGREG.ADR_FANCOIL_MAXIMUM_VALUE
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_MAXIMUM
                     If base.g_swVersion < 2 Then Continue For
                     retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudFancoilMaximum)
-                Case T_ADDRESS_CONFIGREG.ADR_FANCOIL_STARTUPTIME
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_START_UP_TIME
                     If base.g_swVersion < 2 Then Continue For
                     retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudFancoilStartupTime)
-                Case T_ADDRESS_CONFIGREG.ADR_SHOW_SIGN_ADJ
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SHOW_SETPOINT_ADJUSTMENT
                     If base.g_swVersion < 2 Then Continue For
                     retval(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.cbShowSetpointAdjustment)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_CONTROL
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_KEY_CENTER_CENTER_SF
                     If base.g_swVersion < 4 Then Continue For
                     retval(i - startAddress) = uctlKey1.ReadValueFromCtrl(uctlKey1.cbKeyCenterCenter)
-                Case T_ADDRESS_CONFIGREG.ADR_PARAM_MENU_ENABLE
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_PARAM_MENU_ENABLE
                     If base.g_swVersion < 5 Then Continue For
                     retval(i - startAddress) = uctlKey1.ReadValueFromCtrl(uctlKey1.cbParamMenuEnable)
-                Case T_ADDRESS_CONFIGREG.ADR_PROPORTIONAL_BAND_COOL
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_PROPORTIONAL_BAND_COOL
                     If base.g_swVersion < 5 Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudProportionalBandCool)
-                Case T_ADDRESS_CONFIGREG.ADR_RESET_TIME_COOL
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_RESET_TIME_COOL
                     If base.g_swVersion < 5 Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudResetTimeCool)
-                Case T_ADDRESS_CONFIGREG.ADR_MIN_ACTUATING_VALUE_COOL
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MIN_ACTUATING_VALUE_COOL
                     If base.g_swVersion < 5 Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudMinActuatingValueCool)
-                Case T_ADDRESS_CONFIGREG.ADR_MAX_ACTUATING_VALUE_COOL
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MAX_ACTUATING_VALUE_COOL
                     If base.g_swVersion < 5 Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudMaxActuatingValueCool)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_SWITCH_BEHAV
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SWITCH_BEHAVIOUR_FAN
                     If base.g_swVersion < 5 Then Continue For
                     retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudSwitchBehaviourFan)
-                Case T_ADDRESS_CONFIGREG.ADR_DEVICE_STATUS_AFTER_RESET
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_STATE_AFTER_RESET
                     If base.g_swVersion < 6 Then Continue For
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbDeviceStateAfterReset)
-                Case T_ADDRESS_CONFIGREG.ADR_VALUES_AFTER_RESET
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_VALUES_AFTER_RESET
                     If base.g_swVersion < 6 Then Continue For
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbValuesAfterReset)
-                Case T_ADDRESS_CONFIGREG.ADR_HEAT_VALVE_ACTION
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_HEAT_RELAY_DIRECTION
                     If base.g_swVersion < 6 Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbHeatRelayDirection)
-                Case T_ADDRESS_CONFIGREG.ADR_COOL_VALVE_ACTION
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_COOL_RELAY_DIRECTION
                     If base.g_swVersion < 6 Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbCoolRelayDirection)
-                Case T_ADDRESS_CONFIGREG.ADR_FAN_KEY_AUTO
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FAN_KEY_AUTO
                     If base.g_swVersion < 6 Then Continue For
                     retval(i - startAddress) = uctlKey1.ReadValueFromCtrl(uctlKey1.cbFanKeyAuto)
-                Case T_ADDRESS_CONFIGREG.ADR_SETPOINT_OFFSET_BEHAV
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_OFFSET_BEHAVIOUR
                     If base.g_swVersion < 6 Then Continue For
                     retval(i - startAddress) = uctlSetpoint1.ReadValueFromCtrl(uctlSetpoint1.cbSetOffsetBehaviour)
-                Case T_ADDRESS_CONFIGREG.ADR_OCCUP_ECO_CONTEXT
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_OCCUPIED_ECO_CONTEXT
                     If base.g_swVersion < 6 Then Continue For
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbOccupEcoContext)
             End Select

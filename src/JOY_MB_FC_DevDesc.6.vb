@@ -1,11 +1,6 @@
 Partial Public Class JOY_MB_FC_DevDesc
     Implements IDevDesc
 
-    Public END_CONFIGREG
-    Public Const START_INPUTREG As Integer = 511
-    Public END_INPUTREG
-    Public Const START_HOLDREG As Integer = JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_SETPOINT_BASE     '=255
-    Public END_HOLDREG
 #Region "Check Register on Control"
     ''' <summary>
     ''' Returns True only when the screen control mapped to this holding register reports a change.

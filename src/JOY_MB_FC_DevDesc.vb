@@ -180,6 +180,57 @@ Imports System.ComponentModel
    'Date :  18.09.2008
 
    '-------------------------------------------------------------------------------------------------
+   ''' <summary>
+   ''' Sets the screens to the program's default configuration, the parameter file
+   ''' data\default.csv in the program's folder.
+   ''' </summary>
+   Public Sub SetDefaultParameters()
+      LoadParameterFile(IO.Path.Combine(workingDirectory, "data", "default.csv"))
+   End Sub
+
+   ''' <summary>
+   ''' Puts each "address;value" line of a parameter file into its screen control through
+   ''' AnalyzeConfiguration. A file with a line of another form gives a message and changes
+   ''' nothing.
+   ''' </summary>
+   Public Function LoadParameterFile(ByVal fileName As String) As Boolean
+      Dim addresses As New List(Of Integer)
+      Dim values As New List(Of UShort)
+      For Each line As String In IO.File.ReadAllLines(fileName)
+         If line.Trim() = "" Then Continue For
+         Dim fields() As String = line.Split(";"c)
+         Dim address As Integer
+         Dim value As UShort
+         If fields.Length <> 2 OrElse Not Integer.TryParse(fields(0), address) OrElse Not UShort.TryParse(fields(1), value) Then
+            If g_intLanguageLCID = 1031 Then
+               MsgBox("Ungültige Zeile in der Parameterdatei: " & line)
+            Else
+               MsgBox("Invalid line in parameter file: " & line)
+            End If
+            Return False
+         End If
+         addresses.Add(address)
+         values.Add(value)
+      Next
+      For i As Integer = 0 To addresses.Count - 1
+         AnalyzeConfiguration(addresses(i), 1, New UShort() {values(i)})
+      Next
+      Return True
+   End Function
+
+   ''' <summary>
+   ''' Writes the configuration registers from START_CONFIGREG up to END_CONFIGREG, as Write
+   ''' parameter sends them, taken from the screens, as "address;value" lines.
+   ''' </summary>
+   Public Sub SaveParameterFile(ByVal fileName As String)
+      Dim values() As UShort = ReadConfiguration(START_CONFIGREG, END_CONFIGREG - START_CONFIGREG)
+      Dim lines As New List(Of String)
+      For i As Integer = 0 To values.Length - 1
+         lines.Add((START_CONFIGREG + i) & ";" & values(i))
+      Next
+      IO.File.WriteAllLines(fileName, lines)
+   End Sub
+
    Sub StartReadFirmware()
       ' 50 ms before the first tick. PollDevice then lowers the interval to 10 ms.
       frmMain.Tm_PollDevice.Interval = 50

@@ -156,6 +156,7 @@ Module base
         HC_6WV = 2
         JOY_3AO = 4
         HC_3AO_6WV = 5
+        JOY_3AO_4AI_HKE = 6
     End Enum
 
     ''' <summary>

@@ -522,6 +522,47 @@ Partial Public Class frmMain
 
     End Sub
 
+    ''' <summary>
+    ''' The device description that g_device picks; 3DI has its own.
+    ''' </summary>
+    Private Function ActiveDevDesc() As JOY_MB_FC_DevDesc
+        If g_device = T_DEVICE.DEVICE_3DI Then
+            Return g_3DIDevDesc
+        End If
+        Return g_ModBusDevDesc
+    End Function
+
+    Private Sub ParameterLadenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim dlg As New OpenFileDialog
+        dlg.Title = utfMenuTextFilter(0)
+        dlg.Filter = utfMenuTextType(0)
+        If dlg.ShowDialog() = DialogResult.OK Then
+            ActiveDevDesc().LoadParameterFile(dlg.FileName)
+        End If
+    End Sub
+
+    Private Sub ParameterSpeichermToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim dlg As New SaveFileDialog
+        dlg.Title = utfMenuTextFilter(1)
+        dlg.Filter = utfMenuTextType(0)
+        If dlg.ShowDialog() = DialogResult.OK Then
+            ActiveDevDesc().SaveParameterFile(dlg.FileName)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Opens the chosen description from the program's folder with the system's viewer.
+    ''' </summary>
+    Private Sub HilfeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim dlg As New OpenFileDialog
+        dlg.Title = utfMenuTextFilter(2)
+        dlg.Filter = utfMenuTextType(1)
+        dlg.InitialDirectory = My.Application.Info.DirectoryPath
+        If dlg.ShowDialog() = DialogResult.OK Then
+            Process.Start(dlg.FileName)
+        End If
+    End Sub
+
     Private Sub BeendenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsiClose.Click
         Me.Close()
     End Sub

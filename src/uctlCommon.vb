@@ -350,6 +350,40 @@ Partial Public Class uctlCommon
         End Select
     End Function
 
+    ''' <summary>
+    ''' Device-code text for the unit-code register, which holds the T_SUBDEVICE value.
+    ''' </summary>
+    Public Function assembleDeviceCodeText(ByVal v As Integer) As String
+        Select Case v
+            Case T_SUBDEVICE.THREE_STAGES_FANCOIL
+                Return utfDeviceCode(0)
+            Case T_SUBDEVICE.EC_FANCOIL
+                Return utfDeviceCode(1)
+            Case T_SUBDEVICE.HC_6WV
+                Return utfDeviceCode(2)
+            Case T_SUBDEVICE.JOY_3AO
+                Return utfDeviceCode(3)
+            Case T_SUBDEVICE.HC_3AO_6WV
+                Return utfDeviceCode(4)
+            Case Else
+                Return utfDeviceCode(5)
+        End Select
+    End Function
+
+    ''' <summary>
+    ''' Occupancy text for a register value, indexed as the occupancy input combo.
+    ''' </summary>
+    Public Function convertOccupValueToText(ByVal v As Integer) As String
+        Return utfOccupancy(calculateOccupancyIndex(v))
+    End Function
+
+    ''' <summary>
+    ''' Dewpoint or window text for a register value, indexed as the dewpoint input combo.
+    ''' </summary>
+    Public Function convertDewpointEnergyHoldOffValueToText(ByVal v As Integer) As String
+        Return utfDewpointEnergyHoldOff(calculateDewpointIndex(v))
+    End Function
+
     Public Function calculateOccupancyIndex(ByVal v As Integer) As String
         ' Register 0 and 1 map to items 0 and 1. &HFFFF maps to item 2, the "keine
         ' Funktion"/"Disabled" entry.

@@ -504,7 +504,7 @@ Public Class uctlDisplay
     Public Sub SetVersionDependentControlItems()
         Dim shs As Short
         ' Setpoint adjustment is shown only from V009 on.
-        If g_swVersion < SoftwareVersion.V009 Then
+        If g_swVersion < T_SW_VERSIONS.VERSION_1_1_x Then
             lblShowSetpointAdjustment.Visible = False
             cbShowSetpointAdjustment.Visible = False
         Else
@@ -527,7 +527,7 @@ Public Class uctlDisplay
 
 
         ' Before V010 the main screen offers two entries and the selection is forced to 0.
-        If g_swVersion < SoftwareVersion.V010 Then
+        If g_swVersion < T_SW_VERSIONS.VERSION_1_2_x Then
             shs = 0
             cbShowMainScreen.Items.Clear()
             cbShowMainScreen.Items.Add("Raumtemperatur")

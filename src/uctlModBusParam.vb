@@ -46,6 +46,36 @@ Partial Public Class uctlModBusParam
 
     End Sub
 
+    ''' <summary>
+    ''' Index 1 ("open") opens SerialPort1 with the port, baud rate and parity set on this panel,
+    ''' shows the buttons and keeps the settings; index 0 ("close") closes it. A port that cannot
+    ''' be opened gives a message and leaves the combo on "close".
+    ''' </summary>
+    Private Sub cbOpenComPort_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If cbOpenComPort.SelectedIndex = 1 Then
+            Try
+                frmMain.SerialPort1.Open()
+            Catch ex As Exception
+                If g_intLanguageLCID = 1031 Then
+                    MsgBox("COM-Port konnte nicht geöffnet werden!" & vbCrLf & ex.Message)
+                Else
+                    MsgBox("Could not open COM port!" & vbCrLf & ex.Message)
+                End If
+                RemoveHandler cbOpenComPort.SelectedIndexChanged, AddressOf cbOpenComPort_SelectedIndexChanged_1
+                cbOpenComPort.SelectedIndex = 0
+                AddHandler cbOpenComPort.SelectedIndexChanged, AddressOf cbOpenComPort_SelectedIndexChanged_1
+                Return
+            End Try
+            lblComStatus.Text = frmMain.utfComStatus(0)
+            frmMain.ShowButtons()
+            savePortParametersToXML()
+        ElseIf cbOpenComPort.SelectedIndex = 0 Then
+            frmMain.SerialPort1.Close()
+            lblComStatus.Text = frmMain.utfComStatus(1)
+            frmMain.HideButtons()
+        End If
+    End Sub
+
     Public Sub InitControls()
         loadPortParametersToXML()
 

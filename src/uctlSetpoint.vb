@@ -313,7 +313,7 @@ Public Class uctlSetpoint
 
     Public Sub SetVersionDependentControlItems()
         ' The offset behaviour setting is shown only for V6_0 and later.
-        If g_swVersion >= SoftwareVersions.V6_0 Then
+        If g_swVersion >= T_SW_VERSIONS.VERSION_1_5_x Then
             cbSetOffsetBehaviour.Visible = True
             lblSetOffsetBehaviour.Visible = True
         Else
