@@ -28,6 +28,7 @@ Module ParseText
                 If s_OutCd = sRegISTER Then
                     '--------------------------------------------
                     'Kennwort - Berechtigungstufe
+                    Call TxtCoding(s_TxtRead)
                     userCd = Split(s_OutCd, ":")
                     Dim s_Name() As String = Split(userCd(0), ",")
                     g_b_UFind = True

@@ -1,0 +1,81 @@
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's forms on one thread with a message loop, as the program itself does, and
+''' answers its modal dialogs and message boxes the way a person would.
+''' </summary>
+Public Module UiThread
+
+    Private host As Form
+    Private ReadOnly answers As New Dictionary(Of Type, Action(Of Form))
+    ''' <summary>Texts of the message boxes that were shown and closed.</summary>
+    Public ReadOnly Messages As New List(Of String)
+
+    Private Sub EnsureHost()
+        If host IsNot Nothing Then Return
+        Dim ready As New ManualResetEvent(False)
+        Dim t As New Thread(Sub()
+                                host = New Form With {.ShowInTaskbar = False, .Opacity = 0}
+                                AddHandler host.Load, Sub() ready.Set()
+                                Dim answerTimer As New System.Windows.Forms.Timer With {.Interval = 50}
+                                AddHandler answerTimer.Tick, AddressOf AnswerDialogs
+                                answerTimer.Start()
+                                AddHandler Application.ThreadException, Sub(o, ev) Console.WriteLine("UI: " & ev.Exception.ToString())
+                                Application.Run(host)
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        ready.WaitOne()
+    End Sub
+
+    ''' <summary>Runs the action on the forms' thread and waits for it.</summary>
+    Public Sub Run(ByVal action As Action)
+        EnsureHost()
+        Dim failure As Exception = Nothing
+        host.Invoke(New MethodInvoker(Sub()
+                                          Try
+                                              action()
+                                          Catch ex As Exception
+                                              failure = ex
+                                          End Try
+                                      End Sub))
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ''' <summary>The next time a form of this type is shown modally, the answer handles it.</summary>
+    Public Sub Answer(Of T As Form)(ByVal handler As Action(Of T))
+        SyncLock answers
+            answers(GetType(T)) = Sub(f) handler(CType(f, T))
+        End SyncLock
+    End Sub
+
+    ''' <summary>Lets the forms' thread work through its timers and events for a while.</summary>
+    Public Sub Pump(ByVal milliseconds As Integer)
+        Dim until As Date = Date.Now.AddMilliseconds(milliseconds)
+        Do While Date.Now < until
+            Application.DoEvents()
+            Thread.Sleep(5)
+        Loop
+    End Sub
+
+    Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Visible OrElse Not f.Modal Then Continue For
+            Dim textField = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If textField IsNot Nothing Then
+                Messages.Add(CStr(textField.GetValue(f)))
+                f.DialogResult = DialogResult.OK
+                Continue For
+            End If
+            Dim handler As Action(Of Form) = Nothing
+            SyncLock answers
+                If answers.TryGetValue(f.GetType(), handler) Then answers.Remove(f.GetType())
+            End SyncLock
+            If handler IsNot Nothing Then handler(f)
+        Next
+    End Sub
+
+End Module
