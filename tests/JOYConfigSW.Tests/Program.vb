@@ -41,4 +41,29 @@ Friend Module Program
         Return Main.SplitContainer1.Panel2.Controls.OfType(Of T)().Single()
     End Function
 
+    ''' <summary>The Modbus panel of the active device description.</summary>
+    Public Function PortPanel() As uctlModBusParam
+        Return Main.pnlCommon.Controls.OfType(Of uctlModBusParam)().Single()
+    End Function
+
+    ''' <summary>Opens the stand-in's line on the Modbus panel as a person would.</summary>
+    Public Sub OpenPort()
+        Main.g_ModBusDevDesc.InitComPort()
+        With PortPanel()
+            .cbChooseComPort.SelectedItem = Device.PortName
+            .cbParity.SelectedIndex = 0
+            .cbBaudRate.SelectedIndex = 1
+            .cbOpenComPort.SelectedIndex = 1
+        End With
+    End Sub
+
+    ''' <summary>Works through the form's timers until neither reading nor writing runs.</summary>
+    Public Sub WaitWhileBusy()
+        Dim until As Date = Date.Now.AddSeconds(30)
+        Do While (Main.Tm_PollDevice.Enabled OrElse Main.Tm_WriteValues.Enabled) AndAlso Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        Loop
+    End Sub
+
 End Module
