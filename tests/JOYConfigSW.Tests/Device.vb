@@ -8,11 +8,11 @@ Friend Module Device
     Private socat As Process
     Private standIn As Process
 
-    ''' <summary>Starts a new line and a stand-in whose registers come from the lines given.</summary>
+    ''' <summary>Starts a new line and a stand-in with the shipped registers, changed by the lines given.</summary>
     Public Sub Start(ByVal ParamArray registers() As String)
         [Stop]()
-        Dim file As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "registers.csv")
-        IO.File.WriteAllLines(file, registers)
+        Dim file As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "test-registers.csv")
+        IO.File.WriteAllLines(file, IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "registers.csv")).Concat(registers))
         socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & PortName & " pty,raw,echo=0,link=/tmp/joy-device") With {.UseShellExecute = False})
         Do Until IO.File.Exists(PortName) AndAlso IO.File.Exists("/tmp/joy-device")
             Threading.Thread.Sleep(20)

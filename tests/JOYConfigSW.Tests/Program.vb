@@ -4,6 +4,9 @@
 ''' </summary>
 Friend Module Program
 
+    ''' <summary>The user that the start logged in.</summary>
+    Public LoggedInAs As String
+
     Public ReadOnly Property Main As frmMain
         Get
             Return Global.JOYConfigSW.My.MyProject.Forms.frmMain
@@ -26,6 +29,7 @@ Friend Module Program
                                      End Sub)
         ChooseVersion(T_SW_VERSIONS.VERSION_1_6_x)
         UiThread.Run(Sub() Main.Show())
+        LoggedInAs = g_s_UName
     End Sub
 
     ''' <summary>Answers the next version dialog with this version.</summary>
@@ -57,9 +61,12 @@ Friend Module Program
         End With
     End Sub
 
-    ''' <summary>Works through the form's timers until neither reading nor writing runs.</summary>
-    Public Sub WaitWhileBusy()
-        Dim until As Date = Date.Now.AddSeconds(30)
+    ''' <summary>
+    ''' Works through the form's timers until neither reading nor writing runs, or for the time
+    ''' given while the monitor keeps reading.
+    ''' </summary>
+    Public Sub WaitWhileBusy(Optional ByVal milliseconds As Integer = 30000)
+        Dim until As Date = Date.Now.AddMilliseconds(milliseconds)
         Do While (Main.Tm_PollDevice.Enabled OrElse Main.Tm_WriteValues.Enabled) AndAlso Date.Now < until
             Application.DoEvents()
             Threading.Thread.Sleep(5)
