@@ -73,4 +73,16 @@ Friend Module Program
         Loop
     End Sub
 
+    ''' <summary>Chooses a device on the Device menu, answering the version dialog.</summary>
+    Public Sub UseDevice(ByVal item As Func(Of ToolStripMenuItem), Optional ByVal version As T_SW_VERSIONS = T_SW_VERSIONS.VERSION_1_6_x)
+        Program.Start()
+        ChooseVersion(version)
+        UiThread.Run(Sub() item().PerformClick())
+    End Sub
+
+    ''' <summary>Selects the tree node of this topic, which shows its screen.</summary>
+    Public Sub ShowTopic(ByVal name As String)
+        Main.tvTopics.SelectedNode = Main.tvTopics.Nodes.Find(name, False).Single()
+    End Sub
+
 End Module

@@ -12,6 +12,10 @@ Public Module UiThread
     Private ReadOnly answers As New Dictionary(Of Type, Action(Of Form))
     ''' <summary>Texts of the message boxes that were shown and closed.</summary>
     Public ReadOnly Messages As New List(Of String)
+    ''' <summary>Title and filter of the file dialogs that were shown.</summary>
+    Public ReadOnly FileDialogs As New List(Of String)
+    ''' <summary>The file the next file dialog chooses; Nothing cancels it.</summary>
+    Public NextFileName As String
 
     Private Sub EnsureHost()
         If host IsNot Nothing Then Return
@@ -70,12 +74,29 @@ Public Module UiThread
                 f.DialogResult = DialogResult.OK
                 Continue For
             End If
+            Dim owner = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)
+            If TypeOf owner Is FileDialog Then
+                Dim dialog As FileDialog = owner
+                FileDialogs.Add(dialog.Title & " " & dialog.Filter)
+                If NextFileName Is Nothing Then
+                    f.DialogResult = DialogResult.Cancel
+                Else
+                    AllControls(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = NextFileName
+                    f.BeginInvoke(New MethodInvoker(AddressOf CType(f.AcceptButton, Button).PerformClick))
+                End If
+                NextFileName = Nothing
+                Continue For
+            End If
             Dim handler As Action(Of Form) = Nothing
             SyncLock answers
                 If answers.TryGetValue(f.GetType(), handler) Then answers.Remove(f.GetType())
             End SyncLock
-            If handler IsNot Nothing Then handler(f)
+            If handler IsNot Nothing Then f.BeginInvoke(New MethodInvoker(Sub() handler(f)))
         Next
     End Sub
+
+    Private Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) AllControls(c).Concat({c}))
+    End Function
 
 End Module
