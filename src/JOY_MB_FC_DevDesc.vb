@@ -179,7 +179,6 @@ Imports System.ComponentModel
    End Sub
    'Date :  18.09.2008
 
-   '-------------------------------------------------------------------------------------------------
    ''' <summary>
    ''' Sets the screens to the program's default configuration, the parameter file
    ''' data\default.csv in the program's folder.
@@ -231,6 +230,7 @@ Imports System.ComponentModel
       IO.File.WriteAllLines(fileName, lines)
    End Sub
 
+   '-------------------------------------------------------------------------------------------------
    Sub StartReadFirmware()
       ' 50 ms before the first tick. PollDevice then lowers the interval to 10 ms.
       frmMain.Tm_PollDevice.Interval = 50
