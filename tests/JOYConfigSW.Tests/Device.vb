@@ -11,6 +11,7 @@ Friend Module Device
     ''' <summary>Starts a new line and a stand-in with the shipped registers, changed by the lines given.</summary>
     Public Sub Start(ByVal ParamArray registers() As String)
         [Stop]()
+        If socat Is Nothing Then AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() [Stop]()
         Dim file As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "test-registers.csv")
         IO.File.WriteAllLines(file, IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "registers.csv")).Concat(registers))
         socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & PortName & " pty,raw,echo=0,link=/tmp/joy-device") With {.UseShellExecute = False})

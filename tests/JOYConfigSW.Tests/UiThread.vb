@@ -26,7 +26,7 @@ Public Module UiThread
                                 Dim answerTimer As New System.Windows.Forms.Timer With {.Interval = 50}
                                 AddHandler answerTimer.Tick, AddressOf AnswerDialogs
                                 answerTimer.Start()
-                                AddHandler Application.ThreadException, Sub(o, ev) Console.WriteLine("UI: " & ev.Exception.ToString())
+                                AddHandler Application.ThreadException, Sub(o, ev) Console.WriteLine("UI: " & ev.Exception.Message)
                                 Application.Run(host)
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
