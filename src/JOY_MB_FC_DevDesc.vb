@@ -1,5 +1,4 @@
 Imports System
-Imports JOYConfigSW.ModbusCmdClass
 Imports JOYConfigSW.JOY_MB_FC_DevDesc
 Imports Modbus.Device
 Imports Modbus.Data
