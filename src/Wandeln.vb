@@ -332,4 +332,14 @@ Module Wandeln
 
     End Function
 
+    ''' <summary>
+    ''' Clamps v to the control's range, because assigning a Value outside Minimum to Maximum
+    ''' throws.
+    ''' </summary>
+    Public Function LimitToRange(ByVal nud As NumericUpDown, ByVal v As Decimal) As Decimal
+        If v > nud.Maximum Then Return nud.Maximum
+        If v < nud.Minimum Then Return nud.Minimum
+        Return v
+    End Function
+
 End Module

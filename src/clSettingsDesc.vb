@@ -24,9 +24,6 @@ Public Class clSettingsDesc
     ''' </summary>
     Public Function readXmlFile() As Boolean
         Try
-            If Not IO.File.Exists(xmlFilePath) Then
-                Return False
-            End If
             Using stream As New IO.FileStream(xmlFilePath, IO.FileMode.Open, IO.FileAccess.Read)
                 iniXmlDesc = CType(New Xml.Serialization.XmlSerializer(GetType(T_INI_XML_DESC)).Deserialize(stream), T_INI_XML_DESC)
             End Using

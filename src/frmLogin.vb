@@ -90,7 +90,7 @@ Public Class frmLogin
             Exit Sub
         End If
 
-        TxtWrite(tbUserName.Text & "," & tbPassword.Text & ":" & CInt(cbRights.SelectedIndex))
+        TxtWrite(tbUserName.Text & "," & tbPassword.Text & ":" & cbRights.SelectedIndex)
     End Sub
 
     Private Sub btDeleteUser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btDeleteUser.Click
@@ -102,8 +102,8 @@ Public Class frmLogin
     End Sub
 
     Private Sub btCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btCancel.Click
-        ' Without a user the program does not go on.
-        End
+        ' Without a user the program does not go on: closing ends it (FormClosing).
+        Me.Close()
     End Sub
 
     ''' <summary>

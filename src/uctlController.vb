@@ -26,9 +26,9 @@ Public Class uctlController
                              "nudMinActuatingValueHeat", "nudMaxActuatingValueHeat", _
                              "nudMinActuatingValueCool", "nudMaxActuatingValueCool"
                             ' Times and percentages are whole numbers in the register.
-                            nud.Value = LimitValue(nud, value)
+                            nud.Value = LimitToRange(nud, value)
                         Case "nudDefaultHeatOutput", "nudDefaultCoolOutput"
-                            nud.Value = LimitValue(nud, value)
+                            nud.Value = LimitToRange(nud, value)
                             ' Assigning Value raises the ValueChanged handler, which marks the
                             ' control as edited. The mark is cleared after the assignment, so a
                             ' value just read does not count as a user edit.
@@ -36,7 +36,7 @@ Public Class uctlController
                         Case Else
                             ' Temperatures and temperature differences are signed tenths: 215
                             ' shows as 21.5.
-                            nud.Value = LimitValue(nud, ConvertUShortToShort(value) / 10D)
+                            nud.Value = LimitToRange(nud, ConvertUShortToShort(value) / 10D)
                     End Select
 
                 Case "Label"
@@ -171,17 +171,8 @@ Public Class uctlController
     Private Sub SetTempLimits(ByVal nud As NumericUpDown, ByVal min As Decimal, ByVal max As Decimal, ByVal newValue As Decimal)
         nud.Minimum = min
         nud.Maximum = max
-        nud.Value = LimitValue(nud, Math.Round(newValue, 1))
+        nud.Value = LimitToRange(nud, Math.Round(newValue, 1))
     End Sub
-
-    ''' <summary>
-    ''' Assigning a Value outside Minimum to Maximum throws, so values are clamped first.
-    ''' </summary>
-    Private Function LimitValue(ByVal nud As NumericUpDown, ByVal v As Decimal) As Decimal
-        If v > nud.Maximum Then Return nud.Maximum
-        If v < nud.Minimum Then Return nud.Minimum
-        Return v
-    End Function
 
     Private Function EditControls() As Control()
         Return New Control() {cb6WvType, nudControllerDeadBand, nudControllerDeadBandEco, _

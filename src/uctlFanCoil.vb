@@ -22,16 +22,6 @@ Public Class uctlFanCoil
         Return New NumericUpDown() {nudFanStage1Treshold, nudMaxFanOutputAtTemperature, nudFanStage2Treshold, nudFanStage3Treshold}
     End Function
 
-    ''' <summary>
-    ''' Clamps v to the control's range, because assigning a Value outside Minimum to Maximum
-    ''' throws.
-    ''' </summary>
-    Private Function LimitToRange(ByVal nud As NumericUpDown, ByVal v As Decimal) As Decimal
-        If v > nud.Maximum Then Return nud.Maximum
-        If v < nud.Minimum Then Return nud.Minimum
-        Return v
-    End Function
-
     Public Function WriteValueToCtrl(ByVal ctrl As Control, ByVal value As UInt16) As Boolean
         Dim strCtrlType As String = TypeName(ctrl)
         Try
