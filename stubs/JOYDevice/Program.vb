@@ -77,7 +77,7 @@ Module Program
             If length > 2 Then ReadBytes(frame, 2, length - 2, False)
         End If
 
-        Dim crc = Crc16(frame, length - 2)
+        Dim crc = ModbusSerialTransport.Crc16(frame, length - 2)
         If length < 4 OrElse frame(length - 2) <> (crc And &HFF) OrElse frame(length - 1) <> (crc >> 8) Then
             Resync("bad CRC, no answer")
             Return
@@ -131,22 +131,11 @@ Module Program
     End Sub
 
     Sub Send(pdu As Byte())
-        Dim crc = Crc16(pdu, pdu.Length)
+        Dim crc = ModbusSerialTransport.Crc16(pdu, pdu.Length)
         Dim frame(pdu.Length + 1) As Byte
         Array.Copy(pdu, frame, pdu.Length)
         frame(pdu.Length) = CByte(crc And &HFF)
         frame(pdu.Length + 1) = CByte(crc >> 8)
         port.Write(frame, 0, frame.Length)
     End Sub
-
-    Function Crc16(data As Byte(), count As Integer) As Integer
-        Dim crc = &HFFFF
-        For i = 0 To count - 1
-            crc = crc Xor data(i)
-            For b = 1 To 8
-                If (crc And 1) <> 0 Then crc = (crc >> 1) Xor &HA001 Else crc = crc >> 1
-            Next
-        Next
-        Return crc
-    End Function
 End Module

@@ -16,7 +16,7 @@ Namespace Modbus.IO
             _port = port
         End Sub
 
-        Friend Shared Function Crc16(data As Byte(), count As Integer) As UShort
+        Public Shared Function Crc16(data As Byte(), count As Integer) As UShort
             Dim crc As Integer = &HFFFF
             For i = 0 To count - 1
                 crc = crc Xor data(i)

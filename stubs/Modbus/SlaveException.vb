@@ -3,15 +3,11 @@ Namespace Modbus
     Public Class SlaveException
         Inherits Exception
 
-        Public ReadOnly Property SlaveAddress As Byte
-        Public ReadOnly Property FunctionCode As Byte
         Public ReadOnly Property SlaveExceptionCode As Byte
 
         Public Sub New(slave As Byte, functionCode As Byte, code As Byte)
             MyBase.New(String.Format("Modbus exception reply from slave {0} to function code {1}: exception code {2} ({3}).",
                                      slave, functionCode, code, CodeName(code)))
-            Me.SlaveAddress = slave
-            Me.FunctionCode = functionCode
             Me.SlaveExceptionCode = code
         End Sub
 
