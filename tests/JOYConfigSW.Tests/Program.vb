@@ -66,11 +66,7 @@ Friend Module Program
     ''' given while the monitor keeps reading.
     ''' </summary>
     Public Sub WaitWhileBusy(Optional ByVal milliseconds As Integer = 30000)
-        Dim until As Date = Date.Now.AddMilliseconds(milliseconds)
-        Do While (Main.Tm_PollDevice.Enabled OrElse Main.Tm_WriteValues.Enabled) AndAlso Date.Now < until
-            Application.DoEvents()
-            Threading.Thread.Sleep(5)
-        Loop
+        UiThread.Pump(milliseconds, Function() Main.Tm_PollDevice.Enabled OrElse Main.Tm_WriteValues.Enabled)
     End Sub
 
     ''' <summary>Chooses a device on the Device menu, answering the version dialog.</summary>

@@ -33,6 +33,16 @@ Public Module UiThread
         t.IsBackground = True
         t.Start()
         ready.WaitOne()
+        ' At exit the runtime ends the forms' thread wherever it is; parked here it cannot be
+        ' caught inside a drawing call, whose broken end would fail the run.
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                            Dim parked As New ManualResetEvent(False)
+                                                            host.BeginInvoke(New MethodInvoker(Sub()
+                                                                                                   parked.Set()
+                                                                                                   Thread.Sleep(Timeout.Infinite)
+                                                                                               End Sub))
+                                                            parked.WaitOne(5000)
+                                                        End Sub
     End Sub
 
     ''' <summary>Runs the action on the forms' thread and waits for it.</summary>
@@ -56,10 +66,13 @@ Public Module UiThread
         End SyncLock
     End Sub
 
-    ''' <summary>Lets the forms' thread work through its timers and events for a while.</summary>
-    Public Sub Pump(ByVal milliseconds As Integer)
+    ''' <summary>
+    ''' Lets the forms' thread work through its timers and events for a while, or only while
+    ''' the condition holds.
+    ''' </summary>
+    Public Sub Pump(ByVal milliseconds As Integer, Optional ByVal condition As Func(Of Boolean) = Nothing)
         Dim until As Date = Date.Now.AddMilliseconds(milliseconds)
-        Do While Date.Now < until
+        Do While Date.Now < until AndAlso (condition Is Nothing OrElse condition())
             Application.DoEvents()
             Thread.Sleep(5)
         Loop
