@@ -46,6 +46,20 @@ Partial Public Class JOY_MB_FC_DevDesc
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.nudExternalSensorOffset, rcvBuf(regIndex - startAddress))
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TEMPERATURE_UNIT
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbUnitTemperature, rcvBuf(regIndex - startAddress))
+                    ' The temperature registers hold this unit already: the screens take it as the
+                    ' unit shown, without converting, and their limits follow it before they load.
+                    Dim celsius As Boolean = (uctlCommon1.cbUnitTemperature.SelectedIndex = 0)
+                    uctlCommon1.SwitchToCelsius = celsius
+                    uctlCommon1.SwitchToFahrenheit = Not celsius
+                    uctlController1.SwitchToCelsius = celsius
+                    uctlController1.SwitchToFahrenheit = Not celsius
+                    uctlFanCoil1.SwitchToCelsius = celsius
+                    uctlFanCoil1.SwitchToFahrenheit = Not celsius
+                    uctlSetpoint1.SwitchToCelsius = celsius
+                    uctlSetpoint1.SwitchToFahrenheit = Not celsius
+                    uctlTimeChannel1.SwitchToCelsius = celsius
+                    uctlTimeChannel1.SwitchToFahrenheit = Not celsius
+                    SetAllLimitsToTemperatureUnit()
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_HOUR_FORMAT
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbFormatHour, rcvBuf(regIndex - startAddress))
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_DATE_PRESENTATION

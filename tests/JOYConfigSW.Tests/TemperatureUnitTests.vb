@@ -36,4 +36,37 @@ Public Class TemperatureUnitTests
                      End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A parameter file of the other unit loads as its registers hold it: with °F shown the
+    ''' default file in °C, with °C shown a file saved in °F.
+    ''' </summary>
+    <Fact>
+    Public Sub FilesOfTheOtherUnitLoadUnconvertedAndSaveBackUnchanged()
+        Dim folder As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim fahrenheit As String = IO.Path.Combine(folder, "fahrenheit.csv")
+        Dim saved As String = IO.Path.Combine(folder, "saved.csv")
+        IO.File.Delete(fahrenheit)
+        UiThread.Messages.Clear()
+        UiThread.Run(Sub()
+                         Main.btSetToDefault.PerformClick()
+                         Screen(Of uctlCommon)().cbUnitTemperature.SelectedIndex = 1
+                         UiThread.Pump(300)
+                         UiThread.NextFileName = fahrenheit
+                         Main.tsiSaveParameter.PerformClick()
+                         Assert.Contains("20;698", IO.File.ReadAllLines(fahrenheit))
+
+                         For Each file As String In {IO.Path.Combine(folder, "data", "default.csv"), fahrenheit}
+                             UiThread.NextFileName = file
+                             Main.tsiLoadParameter.PerformClick()
+                             UiThread.Pump(300)
+                             IO.File.Delete(saved)
+                             UiThread.NextFileName = saved
+                             Main.tsiSaveParameter.PerformClick()
+                             Assert.Equal(IO.File.ReadAllLines(file), IO.File.ReadAllLines(saved))
+                         Next
+                         Assert.True(Main.Visible)
+                     End Sub)
+        Assert.Empty(UiThread.Messages)
+    End Sub
+
 End Class
