@@ -111,6 +111,8 @@ Partial Public Class JOY_MB_FC_DevDesc
             uctlFanCoil1.SetLimitsToCelsius()
             uctlSetpoint1.SetLimitsToCelsius()
             uctlTimeChannel1.SetLimitsToCelsius()
+            uctlTimeChannel2.SetLimitsToCelsius()
+            uctlTimeChannel3.SetLimitsToCelsius()
 
         ElseIf (uctlCommon1.cbUnitTemperature.SelectedIndex = 1) Then
             uctlCommon1.SetLimitsToFahrenheit()
@@ -118,6 +120,8 @@ Partial Public Class JOY_MB_FC_DevDesc
             uctlFanCoil1.SetLimitsToFahrenheit()
             uctlSetpoint1.SetLimitsToFahrenheit()
             uctlTimeChannel1.SetLimitsToFahrenheit()
+            uctlTimeChannel2.SetLimitsToFahrenheit()
+            uctlTimeChannel3.SetLimitsToFahrenheit()
 
         End If
     End Sub

@@ -59,6 +59,10 @@ Partial Public Class JOY_MB_FC_DevDesc
                     uctlSetpoint1.SwitchToFahrenheit = Not celsius
                     uctlTimeChannel1.SwitchToCelsius = celsius
                     uctlTimeChannel1.SwitchToFahrenheit = Not celsius
+                    uctlTimeChannel2.SwitchToCelsius = celsius
+                    uctlTimeChannel2.SwitchToFahrenheit = Not celsius
+                    uctlTimeChannel3.SwitchToCelsius = celsius
+                    uctlTimeChannel3.SwitchToFahrenheit = Not celsius
                     SetAllLimitsToTemperatureUnit()
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_HOUR_FORMAT
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbFormatHour, rcvBuf(regIndex - startAddress))

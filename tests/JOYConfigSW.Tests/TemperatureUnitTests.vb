@@ -38,7 +38,7 @@ Public Class TemperatureUnitTests
 
     ''' <summary>
     ''' A parameter file of the other unit loads as its registers hold it: with °F shown the
-    ''' default file in °C, with °C shown a file saved in °F.
+    ''' default file in °C, with °C shown a file saved in °F, time channels 2 and 3 included.
     ''' </summary>
     <Fact>
     Public Sub FilesOfTheOtherUnitLoadUnconvertedAndSaveBackUnchanged()
@@ -49,11 +49,18 @@ Public Class TemperatureUnitTests
         UiThread.Messages.Clear()
         UiThread.Run(Sub()
                          Main.btSetToDefault.PerformClick()
+                         ' Time channels 2 and 3 convert on the switch as channel 1 does.
+                         Dim timeChannels = Main.SplitContainer1.Panel2.Controls.OfType(Of uctlTimeChannel)().ToArray()
+                         timeChannels(1).nudSetPointPeriod1.Value = 21D
+                         timeChannels(2).nudSetPointPeriod1.Value = 21D
                          Screen(Of uctlCommon)().cbUnitTemperature.SelectedIndex = 1
                          UiThread.Pump(300)
                          UiThread.NextFileName = fahrenheit
                          Main.tsiSaveParameter.PerformClick()
-                         Assert.Contains("20;698", IO.File.ReadAllLines(fahrenheit))
+                         Dim lines As String() = IO.File.ReadAllLines(fahrenheit)
+                         For Each line As String In {"20;698", "37;320", "58;698", "79;698"}
+                             Assert.Contains(line, lines)
+                         Next
 
                          For Each file As String In {IO.Path.Combine(folder, "data", "default.csv"), fahrenheit}
                              UiThread.NextFileName = file
