@@ -84,6 +84,8 @@ Partial Public Class JOY_MB_FC_DevDesc
         uctlKey1.DisableControls()
         uctlSetpoint1.DisableControls()
         uctlTimeChannel1.DisableControls()
+        uctlTimeChannel2.DisableControls()
+        uctlTimeChannel3.DisableControls()
 
     End Sub
 
@@ -96,6 +98,8 @@ Partial Public Class JOY_MB_FC_DevDesc
         uctlKey1.EnableControls()
         uctlSetpoint1.EnableControls()
         uctlTimeChannel1.EnableControls()
+        uctlTimeChannel2.EnableControls()
+        uctlTimeChannel3.EnableControls()
 
     End Sub
 

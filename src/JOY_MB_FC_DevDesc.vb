@@ -105,6 +105,8 @@ Imports System.ComponentModel
             (uctlFanCoil1.ValueChanged = True) Or _
             (uctlSetpoint1.ValueChanged = True) Or _
             (uctlTimeChannel1.ValueChanged = True) Or _
+            (uctlTimeChannel2.ValueChanged = True) Or _
+            (uctlTimeChannel3.ValueChanged = True) Or _
             (uctlKey1.ValueChanged = True) Then
          uctlCommon1.ValueChanged = False
          uctlFanCoil1.ValueChanged = False
@@ -113,6 +115,8 @@ Imports System.ComponentModel
          uctlKey1.ValueChanged = False
          uctlSetpoint1.ValueChanged = False
          uctlTimeChannel1.ValueChanged = False
+         uctlTimeChannel2.ValueChanged = False
+         uctlTimeChannel3.ValueChanged = False
          retVal = True
       Else
          retVal = False
@@ -135,6 +139,8 @@ Imports System.ComponentModel
         (uctlFanCoil1.ParamChanged = True) Or _
         (uctlSetpoint1.ParamChanged = True) Or _
         (uctlTimeChannel1.ParamChanged = True) Or _
+        (uctlTimeChannel2.ParamChanged = True) Or _
+        (uctlTimeChannel3.ParamChanged = True) Or _
         (uctlKey1.ParamChanged = True) Then
          uctlCommon1.ParamChanged = False
          uctlDisplay1.ParamChanged = False
@@ -143,6 +149,8 @@ Imports System.ComponentModel
          uctlKey1.ParamChanged = False
          uctlSetpoint1.ParamChanged = False
          uctlTimeChannel1.ParamChanged = False
+         uctlTimeChannel2.ParamChanged = False
+         uctlTimeChannel3.ParamChanged = False
          retVal = True
       Else
          retVal = False
@@ -589,7 +597,7 @@ Imports System.ComponentModel
             tmChannelnode.Nodes.Add("Zeitkanal 1").Name = "TimeChannel1"
             tmChannelnode.Nodes.Add("Zeitkanal 2").Name = "TimeChannel2"
             tmChannelnode.Nodes.Add("Zeitkanal 3").Name = "TimeChannel3"
-            frmMain.tvTopics.SelectedNode.Name = "Common"
+            frmMain.tvTopics.SelectedNode = frmMain.tvTopics.Nodes("Common")
             frmMain.tvTopics.Select()
          ElseIf g_intLanguageLCID = 1033 Then
             frmMain.tvTopics.Nodes.Add("Common").Name = "Common"
@@ -603,7 +611,7 @@ Imports System.ComponentModel
             tmChannelnode.Nodes.Add("Timechannel 1").Name = "TimeChannel1"
             tmChannelnode.Nodes.Add("Timechannel 2").Name = "TimeChannel2"
             tmChannelnode.Nodes.Add("Timechannel 3").Name = "TimeChannel3"
-            frmMain.tvTopics.SelectedNode.Name = "Common"
+            frmMain.tvTopics.SelectedNode = frmMain.tvTopics.Nodes("Common")
             frmMain.tvTopics.Select()
          End If
 

@@ -34,6 +34,7 @@ Module ParseText
                     g_b_UFind = True
                     g_s_UName = s_Name(0)
                     g_by_URights = userCd(1)
+                    objReader.Close()
                     Exit Sub
                 End If
             Loop

@@ -34,8 +34,10 @@ Partial Public Class uctlCommon
                             ud.Value = CType(value, Integer) ' Konvertierung: UInt16 nach Integer
                         Case "nudInternalSensorOffset"
                             ' The register holds signed tenths. &H7FFF marks a sensor fault and is
-                            ' shown as 999.9, which ReadValueFromCtrl turns back into &H7FFF.
+                            ' shown as 999.9, which ReadValueFromCtrl turns back into &H7FFF. The
+                            ' maximum is widened for it, and the unit limits keep it while it shows.
                             If (value = &H7FFF) Then         ' Sensorfehler 32767
+                                ud.Maximum = 999.9D
                                 ud.Value = 999.9D            ' Anzeige in Form: 999.9
                             Else
                                 ' The signed value is divided by 10, e.g. 25 is shown as 2.5 and
@@ -44,6 +46,7 @@ Partial Public Class uctlCommon
                             End If
                         Case "nudExternalSensorOffset"
                             If (value = &H7FFF) Then         ' Sensorfehler 32767
+                                ud.Maximum = 999.9D
                                 ud.Value = 999.9D            ' Anzeige in Form: 999.9
                             Else
                                 ud.Value = Wandeln.ConvertUShortToShort(value) / 10   ' Konvertierung: UInt16 nach Short mit Dezimalstelle
@@ -278,7 +281,7 @@ Partial Public Class uctlCommon
                 Case "CheckBox"
                     Dim chk As CheckBox
                     chk = DirectCast(ctrl, CheckBox)
-                    Return CUShort(chk.Checked)
+                    Return -chk.Checked And 1
 
             End Select
         Catch
@@ -671,18 +674,19 @@ Partial Public Class uctlCommon
 
         ' The limits are widened before the value is scaled. Otherwise an offset such as 10 °C,
         ' which becomes 18 °F, would exceed the old maximum of 15.
+        ' The sensor-fault marker 999.9 keeps its maximum and is not converted.
         nudInternalSensorOffset.Minimum = -30
-        nudInternalSensorOffset.Maximum = 30
+        nudInternalSensorOffset.Maximum = If(nudInternalSensorOffset.Value = 999.9D, 999.9D, 30)
         nudInternalSensorOffset.Increment = 0.1
 
         nudExternalSensorOffset.Minimum = -30
-        nudExternalSensorOffset.Maximum = 30
+        nudExternalSensorOffset.Maximum = If(nudExternalSensorOffset.Value = 999.9D, 999.9D, 30)
         nudExternalSensorOffset.Increment = 0.1
 
         ' The flag makes repeated calls convert only once until SetLimitsToCelsius runs.
         If (SwitchToFahrenheit = False) Then
-            nudExternalSensorOffset.Value = (nudExternalSensorOffset.Value * 9) / 5
-            nudInternalSensorOffset.Value = (nudInternalSensorOffset.Value * 9) / 5
+            If nudExternalSensorOffset.Value <> 999.9D Then nudExternalSensorOffset.Value = (nudExternalSensorOffset.Value * 9) / 5
+            If nudInternalSensorOffset.Value <> 999.9D Then nudInternalSensorOffset.Value = (nudInternalSensorOffset.Value * 9) / 5
             SwitchToFahrenheit = True
         End If
         SwitchToCelsius = False
@@ -692,19 +696,20 @@ Partial Public Class uctlCommon
     Public Sub SetLimitsToCelsius()
         ' The value is scaled down before the limits narrow, e.g. 18 °F becomes 10 °C. A value
         ' still above 15 after scaling is clamped when the maximum is set.
+        ' The sensor-fault marker 999.9 is not converted and keeps its maximum.
         If (SwitchToCelsius = False) Then
-            nudInternalSensorOffset.Value = (nudInternalSensorOffset.Value * 5) / 9
-            nudExternalSensorOffset.Value = (nudExternalSensorOffset.Value * 5) / 9
+            If nudInternalSensorOffset.Value <> 999.9D Then nudInternalSensorOffset.Value = (nudInternalSensorOffset.Value * 5) / 9
+            If nudExternalSensorOffset.Value <> 999.9D Then nudExternalSensorOffset.Value = (nudExternalSensorOffset.Value * 5) / 9
             SwitchToCelsius = True
         End If
         SwitchToFahrenheit = False
 
         nudInternalSensorOffset.Minimum = -15
-        nudInternalSensorOffset.Maximum = 15
+        nudInternalSensorOffset.Maximum = If(nudInternalSensorOffset.Value = 999.9D, 999.9D, 15)
         nudInternalSensorOffset.Increment = 0.1
 
         nudExternalSensorOffset.Minimum = -15
-        nudExternalSensorOffset.Maximum = 15
+        nudExternalSensorOffset.Maximum = If(nudExternalSensorOffset.Value = 999.9D, 999.9D, 15)
         nudExternalSensorOffset.Increment = 0.1
 
     End Sub
@@ -869,7 +874,9 @@ Partial Public Class uctlCommon
                 cbInput2Potfree.Items(6) = "Window contact NC"
                 cbInput2Potfree.Items(7) = "Occupancy NC"
                 cbInput2Potfree.Items(8) = "Dewpoint NC"
-                If (g_swVersion < 2) Then
+                ' The keycard items 9 and 10 are there only while the list holds them (firmware
+                ' 1.1.x and later, see SetVersionDependentControlItems).
+                If (cbInput2Potfree.Items.Count > 10) Then
                     cbInput2Potfree.Items(9) = "Keycard NO"
                     cbInput2Potfree.Items(10) = "Keycard NC"
                 End If
@@ -1196,19 +1203,19 @@ Partial Public Class uctlCommon
         End If
 
         If (g_swVersion < 3) Then
-            ' The previous selection is kept across the rebuild, so it must be a valid index in
-            ' the new list.
+            ' The previous selection is kept across the rebuild. The third item "Aus" is not in
+            ' these lists and shows as the first, as calculateFormatHourIndex does for 255.
             selIndex = cbFormatHour.SelectedIndex
             cbFormatHour.Items.Clear()
             cbFormatHour.Items.Add("24h(pm)")
             cbFormatHour.Items.Add("12h(am)")
-            cbFormatHour.SelectedIndex = selIndex
+            cbFormatHour.SelectedIndex = If(selIndex = 2, 0, selIndex)
 
             selIndex = cbFormatDate.SelectedIndex
             cbFormatDate.Items.Clear()
             cbFormatDate.Items.Add("TT.MM.JJ")
             cbFormatDate.Items.Add("JJ/MM/TT")
-            cbFormatDate.SelectedIndex = selIndex
+            cbFormatDate.SelectedIndex = If(selIndex = 2, 0, selIndex)
 
             If (g_intLanguageLCID = &H409S) Then
                 cbFormatHour.Items(0) = ("24h(pm)")

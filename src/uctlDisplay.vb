@@ -37,31 +37,31 @@ Public Class uctlDisplay
                         Case "nudBrightnessRing" : nud.Value = value
                         Case "nudBrightnessLCD" : nud.Value = value
                         Case "nudHour"
-                            ' Setting Value raises nudHour_ValueChanged only when the value
-                            ' actually differs, and that handler sets this flag and the bold font
-                            ' again.
+                            ' Setting Value raises nudHour_ValueChanged when the value differs,
+                            ' and that handler sets this flag and the bold font. They are reset
+                            ' after it, so a value from the device counts as unchanged.
+                            nud.Value = value
                             Hour_ValueChanged = False
                             nudHour.Font = New Drawing.Font("Tahoma", 8.25, FontStyle.Regular)
-                            nud.Value = value
                         Case "nudMinute"
+                            nud.Value = value
                             Minute_ValueChanged = False
                             nudMinute.Font = New Drawing.Font("Tahoma", 8.25, FontStyle.Regular)
-                            nud.Value = value
                         Case "nudDay"
+                            nud.Value = value
                             Day_ValueChanged = False
                             nudDay.Font = New Drawing.Font("Tahoma", 8.25, FontStyle.Regular)
-                            nud.Value = value
                         Case "nudMonth"
+                            nud.Value = value
                             Month_ValueChanged = False
                             nudMonth.Font = New Drawing.Font("Tahoma", 8.25, FontStyle.Regular)
-                            nud.Value = value
                         Case "nudYear"
-                            Year_ValueChanged = False
-                            nudYear.Font = New Drawing.Font("Tahoma", 8.25, FontStyle.Regular)
                             ' The register holds the year minus 2000, e.g. 16 becomes 2016.
                             ' nudYear accepts only 2000 to 2099, so a register value above 99
                             ' throws and lands in the Catch.
                             nud.Value = value + 2000
+                            Year_ValueChanged = False
+                            nudYear.Font = New Drawing.Font("Tahoma", 8.25, FontStyle.Regular)
                         Case Else
                             ' Other numeric fields hold the register in tenths, clamped to the
                             ' control's range, e.g. 215 shows as 21.5.
@@ -131,7 +131,8 @@ Public Class uctlDisplay
 
             Select Case ctrlType
                 Case "NumericUpDown"
-                    CType(ctrl, NumericUpDown).Value = 0
+                    ' 0, or the nearest value the field takes, such as 2000 for the year.
+                    CType(ctrl, NumericUpDown).Value = Wandeln.LimitToRange(ctrl, 0)
                 Case "TextBox"
 
                     CType(ctrl, TextBox).Text = "Fehler"

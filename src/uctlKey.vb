@@ -135,7 +135,7 @@ Public Class uctlKey
 
                 Case "CheckBox"
                     Dim CtrlCheckBox As Windows.Forms.CheckBox = CType(ctrl, Windows.Forms.CheckBox)
-                    Return CUShort(CtrlCheckBox.Checked)
+                    Return -CtrlCheckBox.Checked And 1
             End Select
         Catch
             MsgBox(ctrl.Name)

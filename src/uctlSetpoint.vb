@@ -194,9 +194,9 @@ Public Class uctlSetpoint
         If Not Me.SwitchToCelsius Then
             With Me
                 ' The value is converted while the Fahrenheit limits still hold, so 69.8 °F
-                ' returns to 21 °C before Maximum narrows to 50. The flag stops a second call from
-                ' converting again.
-                .nudSetPointAfterReset.Value = ((.nudSetPointAfterReset.Value - 32) * 5) / 9
+                ' returns to 21 °C before Maximum narrows to 50. A value below 32 °F comes to the
+                ' minimum, 0 °C. The flag stops a second call from converting again.
+                .nudSetPointAfterReset.Value = Wandeln.LimitToRange(.nudSetPointAfterReset, ((.nudSetPointAfterReset.Value - 32) * 5) / 9)
                 .nudSetPointRange.Value = (.nudSetPointRange.Value * 5) / 9
                 .nudSetPointStepRange.Value = (.nudSetPointStepRange.Value * 5) / 9
                 Me.SwitchToCelsius = True

@@ -313,7 +313,7 @@ Public Class uctlTimeChannel
             Case 31
                 'Mo - Fr
                 cbxTimeChannelWeek.Checked = False
-                cbxTimeChannelWorkingWeek.Checked = False
+                cbxTimeChannelWorkingWeek.Checked = True
                 cbTimeChannelFromDay.SelectedIndex = 0
                 cbTimeChannelToDay.SelectedIndex = 4
 
@@ -496,18 +496,19 @@ Public Class uctlTimeChannel
     End Sub
 
     ''' <summary>
-    ''' Inverse of SetLimitsToFahrenheit, for example 70.7 °F → (70.7 − 32) × 5/9 = 21.5 °C. The
-    ''' values are converted only if they currently hold Fahrenheit.
+    ''' Inverse of SetLimitsToFahrenheit, for example 70.7 °F → (70.7 − 32) × 5/9 = 21.5 °C, and a
+    ''' value below 32 °F comes to 0 °C. The values are converted only if they currently hold
+    ''' Fahrenheit.
     ''' </summary>
     Public Sub SetLimitsToCelsius()
 
         ' Values are converted while Maximum is still 122. If Maximum were lowered to 50 first, a
         ' value such as 69.8 °F would be clamped to 50 and then become 10 °C instead of 21 °C.
         If SwitchToCelsius = False Then
-            Me.nudSetPointPeriod1.Value = (Me.nudSetPointPeriod1.Value - 32) * 5 / 9
-            Me.nudSetPointPeriod2.Value = (Me.nudSetPointPeriod2.Value - 32) * 5 / 9
-            Me.nudSetPointPeriod3.Value = (Me.nudSetPointPeriod3.Value - 32) * 5 / 9
-            Me.nudSetPointPeriod4.Value = (Me.nudSetPointPeriod4.Value - 32) * 5 / 9
+            Me.nudSetPointPeriod1.Value = Wandeln.LimitToRange(Me.nudSetPointPeriod1, (Me.nudSetPointPeriod1.Value - 32) * 5 / 9)
+            Me.nudSetPointPeriod2.Value = Wandeln.LimitToRange(Me.nudSetPointPeriod2, (Me.nudSetPointPeriod2.Value - 32) * 5 / 9)
+            Me.nudSetPointPeriod3.Value = Wandeln.LimitToRange(Me.nudSetPointPeriod3, (Me.nudSetPointPeriod3.Value - 32) * 5 / 9)
+            Me.nudSetPointPeriod4.Value = Wandeln.LimitToRange(Me.nudSetPointPeriod4, (Me.nudSetPointPeriod4.Value - 32) * 5 / 9)
 
             SwitchToCelsius = True
         End If
@@ -863,19 +864,19 @@ Public Class uctlTimeChannel
         Me.ParamChanged = True
     End Sub
 
-    Private Sub nudStartHourPeriod1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudStartHourPeriod1.ValueChanged
+    Private Sub nudStartHourPeriod1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudStartHourPeriod1.ValueChanged, nudStartMinutePeriod1.ValueChanged
         Me.ParamChanged = True
     End Sub
 
-    Private Sub nudStartHourPeriod2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudStartHourPeriod2.ValueChanged
+    Private Sub nudStartHourPeriod2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudStartHourPeriod2.ValueChanged, nudStartMinutePeriod2.ValueChanged
         Me.ParamChanged = True
     End Sub
 
-    Private Sub nudStartHourPeriod3_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudStartHourPeriod3.ValueChanged
+    Private Sub nudStartHourPeriod3_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudStartHourPeriod3.ValueChanged, nudStartMinutePeriod3.ValueChanged
         Me.ParamChanged = True
     End Sub
 
-    Private Sub nudStartHourPeriod4_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudStartHourPeriod4.ValueChanged
+    Private Sub nudStartHourPeriod4_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudStartHourPeriod4.ValueChanged, nudStartMinutePeriod4.ValueChanged
         Me.ParamChanged = True
     End Sub
 

@@ -17,6 +17,7 @@ Public Class DeviceMenuTests
         UiThread.Run(Sub()
                          Assert.Equal("JOY HC 3AO 3DI configuration", Main.Text)
                          Assert.Equal(7, Main.tvTopics.Nodes.Count)
+                         Assert.Same(Main.tvTopics.Nodes("Common"), Main.tvTopics.SelectedNode)
                          Assert.False(Main.pnlCommon.Visible Or Main.pnlModBusButton.Visible)
                          Dim common = Screen(Of uctlCommon)()
                          Assert.NotSame(modbusCommon, common)
@@ -28,6 +29,22 @@ Public Class DeviceMenuTests
                          Main.btSetToDefault.PerformClick()
                          Assert.Equal(21D, Screen(Of uctlSetpoint)().nudSetPointAfterReset.Value)
                      End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The 3DI input 2 list has its keycard items from firmware 1.1 on: choosing a version
+    ''' again, older or newer, rebuilds it in English without a missing item.
+    ''' </summary>
+    <Fact>
+    Public Sub ThreeDIInputListFollowsTheVersionAgain()
+        For Each version As T_SW_VERSIONS In {T_SW_VERSIONS.VERSION_1_0_14, T_SW_VERSIONS.VERSION_1_0_14, T_SW_VERSIONS.VERSION_1_6_x}
+            Program.UseDevice(Function() Main.Fancoil3DIToolStripMenuItem, version)
+            UiThread.Run(Sub()
+                             Dim input2 = Screen(Of uctlCommon)().cbInput2Potfree
+                             Assert.Equal("Dewpoint NC", input2.Items(8))
+                             Assert.Equal(If(version = T_SW_VERSIONS.VERSION_1_6_x, 11, 9), input2.Items.Count)
+                         End Sub)
+        Next
     End Sub
 
     <Fact>

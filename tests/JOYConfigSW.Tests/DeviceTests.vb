@@ -19,7 +19,11 @@ Public Class DeviceTests
     Public Sub PollFillsTheScreensWithTheDeviceRegisters()
         UiThread.Run(Sub()
                          Main.btRead1.PerformClick()
+                         ' No page, time channels 2 and 3 included, takes edits while the read runs.
+                         Dim timeChannels = Main.SplitContainer1.Panel2.Controls.OfType(Of uctlTimeChannel)().ToArray()
+                         Assert.All(timeChannels, Sub(t) Assert.False(t.nudSetPointPeriod1.Enabled))
                          Program.WaitWhileBusy()
+                         Assert.All(timeChannels, Sub(t) Assert.True(t.nudSetPointPeriod1.Enabled))
                          Assert.Equal("1.6.x", Screen(Of uctlCommon)().tbFirmware.Text)
                          Assert.Equal("21.5", Screen(Of uctlCommon)().lblTemperatureInternValue.Text)
                          Assert.Equal("19.8", Screen(Of uctlController)().lblActualValueExtern.Text)
@@ -56,6 +60,28 @@ Public Class DeviceTests
                          Program.WaitWhileBusy()
                          Assert.Equal(225US, master.ReadHoldingRegisters(1, 255, 1)(0))
                          Assert.Equal(22.5D, Screen(Of uctlSetpoint)().nudSetPointBaseInput.Value)
+                     End Sub)
+        Assert.Empty(UiThread.Messages)
+    End Sub
+
+    ''' <summary>
+    ''' A device of older firmware read after a newer one with the format "Off" chosen: the
+    ''' shorter format lists show their first item instead.
+    ''' </summary>
+    <Fact>
+    Public Sub OlderFirmwareReadAfterFormatOffKeepsTheFormatLists()
+        UiThread.Run(Sub()
+                         Dim common = Screen(Of uctlCommon)()
+                         common.cbFormatHour.SelectedIndex = 2
+                         common.cbFormatDate.SelectedIndex = 2
+                         master.WriteMultipleRegisters(1, 1, New UShort() {17})
+                         Main.btRead1.PerformClick()
+                         Program.WaitWhileBusy()
+                         Assert.Equal("1.1.x", common.tbFirmware.Text)
+                         Assert.Equal(2, common.cbFormatHour.Items.Count)
+                         Assert.Equal(0, common.cbFormatDate.SelectedIndex)
+                         Program.ChooseVersion(T_SW_VERSIONS.VERSION_1_6_x)
+                         Main.btSelectSwVersion.PerformClick()
                      End Sub)
         Assert.Empty(UiThread.Messages)
     End Sub

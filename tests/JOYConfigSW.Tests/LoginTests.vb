@@ -16,6 +16,8 @@ Public Class LoginTests
         UiThread.Run(Sub()
                          TxtWrite("anna,secret:2")
                          TxtRead("anna,secret")
+                         ' The user file is free again for the next user.
+                         TxtWrite("bert,pw:0")
                      End Sub)
         Assert.True(g_b_UFind)
         Assert.Equal("anna", g_s_UName)

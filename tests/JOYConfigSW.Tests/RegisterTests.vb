@@ -70,4 +70,13 @@ Public Class RegisterTests
                      End Sub)
     End Sub
 
+    <Fact>
+    Public Sub YearBeyondTheFieldFallsBackWithAMessage()
+        UiThread.Run(Sub()
+                         Main.g_ModBusDevDesc.AnalyzeResponse(268, 1, T_REGISTER_ENUM.HOLDINGREGS, New UShort() {150})
+                         Assert.Equal(2000D, Screen(Of uctlDisplay)().nudYear.Value)
+                     End Sub)
+        Assert.Equal("nudYear", Assert.Single(UiThread.Messages))
+    End Sub
+
 End Class

@@ -65,4 +65,19 @@ Public Class ScreenTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub TimeChannelEditsOnEveryPageAreReportedOnce()
+        Program.UseDevice(Function() Main.FancoilModbusToolStripMenuItem)
+        UiThread.Run(Sub()
+                         Dim desc As JOY_MB_FC_DevDesc = Main.g_ModBusDevDesc
+                         Dim timeChannels = Main.SplitContainer1.Panel2.Controls.OfType(Of uctlTimeChannel)().ToArray()
+                         desc.CheckParams()
+                         timeChannels(0).nudStartMinutePeriod2.Value = 30
+                         Assert.True(desc.CheckParams())
+                         timeChannels(2).nudStartHourPeriod1.Value = 7
+                         Assert.True(desc.CheckParams())
+                         Assert.False(desc.CheckParams())
+                     End Sub)
+    End Sub
+
 End Class

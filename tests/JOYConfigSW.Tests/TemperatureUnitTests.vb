@@ -5,6 +5,7 @@ Public Class TemperatureUnitTests
 
     Public Sub New()
         Program.UseDevice(Function() Main.FancoilModbusToolStripMenuItem)
+        UiThread.Messages.Clear()
     End Sub
 
     <Fact>
@@ -17,6 +18,8 @@ Public Class TemperatureUnitTests
                          controller.nudFrostProtection.Value = 5D
                          controller.nudControllerDeadBand.Value = 1.5D
                          fanCoil.nudFanStage2Treshold.Value = 2D
+                         ' A sensor offset of &H7FFF marks a sensor fault and stays so in either unit.
+                         Main.g_ModBusDevDesc.AnalyzeResponse(4, 2, T_REGISTER_ENUM.CONFIGREGS, New UShort() {&H7FFF, 25})
 
                          Screen(Of uctlCommon)().cbUnitTemperature.SelectedIndex = 1
                          UiThread.Pump(300)
@@ -25,6 +28,7 @@ Public Class TemperatureUnitTests
                          Assert.Equal(41D, controller.nudFrostProtection.Value)
                          Assert.Equal(2.7D, controller.nudControllerDeadBand.Value)
                          Assert.Equal(3.6D, fanCoil.nudFanStage2Treshold.Value)
+                         Assert.Equal(New UShort() {&H7FFF, 45}, Main.g_ModBusDevDesc.ReadConfiguration(4, 2))
 
                          Screen(Of uctlCommon)().cbUnitTemperature.SelectedIndex = 0
                          UiThread.Pump(300)
@@ -33,7 +37,20 @@ Public Class TemperatureUnitTests
                          Assert.Equal(5D, controller.nudFrostProtection.Value)
                          Assert.Equal(1.5D, controller.nudControllerDeadBand.Value)
                          Assert.Equal(2D, fanCoil.nudFanStage2Treshold.Value)
+                         Assert.Equal(New UShort() {&H7FFF, 25}, Main.g_ModBusDevDesc.ReadConfiguration(4, 2))
+
+                         ' Setpoints below 32 °F come to the Celsius minimum, 0 °C.
+                         Dim timeChannel = Main.SplitContainer1.Panel2.Controls.OfType(Of uctlTimeChannel)().First()
+                         Screen(Of uctlCommon)().cbUnitTemperature.SelectedIndex = 1
+                         UiThread.Pump(300)
+                         setpoint.nudSetPointAfterReset.Value = 14D
+                         timeChannel.nudSetPointPeriod1.Value = 14D
+                         Screen(Of uctlCommon)().cbUnitTemperature.SelectedIndex = 0
+                         UiThread.Pump(300)
+                         Assert.Equal(0D, setpoint.nudSetPointAfterReset.Value)
+                         Assert.Equal(0D, timeChannel.nudSetPointPeriod1.Value)
                      End Sub)
+        Assert.Empty(UiThread.Messages)
     End Sub
 
     ''' <summary>
@@ -46,7 +63,6 @@ Public Class TemperatureUnitTests
         Dim fahrenheit As String = IO.Path.Combine(folder, "fahrenheit.csv")
         Dim saved As String = IO.Path.Combine(folder, "saved.csv")
         IO.File.Delete(fahrenheit)
-        UiThread.Messages.Clear()
         UiThread.Run(Sub()
                          Main.btSetToDefault.PerformClick()
                          ' Time channels 2 and 3 convert on the switch as channel 1 does.
