@@ -15,10 +15,6 @@ Partial Public Class JOY_MB_FC_DevDesc
         ' end. For example, startAddress 30 with numRegisters 10 visits registers 30 to 39 and
         ' reads rcvBuf(0) to rcvBuf(9).
         For regIndex As Int32 = startAddress To startAddress + numRegisters - 1
-            ' Select Case runs only the first Case whose value matches. The numbered time channel
-            ' cases sit between enum cases, so an enum member above them that shares one of those
-            ' numbers takes the register. An enum member below them that shares a number never
-            ' runs for it.
             Select Case regIndex
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_DEVICE_CODING
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.tbUnitCode, rcvBuf(regIndex - startAddress))
@@ -104,10 +100,10 @@ Partial Public Class JOY_MB_FC_DevDesc
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_STAGES
                     uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.cbNrOfFanStages, rcvBuf(regIndex - startAddress))
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_CTR_STAGE1_TRESHOLD
-                    ' Only g_subdevice 0 shows this register as the stage 1 fan threshold. Any
-                    ' other variant shows it as the maximum fan output at temperature. The stage 2
-                    ' and 3 thresholds below are shown for all variants.
-                    If g_subdevice = 0 Then
+                    ' Only the three-stage fan coil shows this register as the stage 1 fan
+                    ' threshold. Any other variant shows it as the maximum fan output at
+                    ' temperature. The stage 2 and 3 thresholds below are shown for all variants.
+                    If g_subdevice = T_SUBDEVICE.THREE_STAGES_FANCOIL Then
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFanStage1Treshold, rcvBuf(regIndex - startAddress))
                     Else
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudMaxFanOutputAtTemperature, rcvBuf(regIndex - startAddress))
@@ -132,139 +128,137 @@ Partial Public Class JOY_MB_FC_DevDesc
                 ' periods of five registers: start hour, start minute, setpoint, fan stage, eco
                 ' mode. A field's register is channel start + 1 + (period - 1) * 5 + field offset.
                 ' For example, channel 2, period 3, start hour is 55 + 1 + 10 + 0 = 66.
-                Case 34
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_WEEKDAYMASK
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.txtTimeChannelText, rcvBuf(regIndex - startAddress))
-                Case 35
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_1_STARTHOUR
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudStartHourPeriod1, rcvBuf(regIndex - startAddress))
-                Case 36
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_1_STARTMINUTE
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudStartMinutePeriod1, rcvBuf(regIndex - startAddress))
                 ' The fan stage case is listed before the setpoint case, but the registers run
-                ' setpoint (37) then fan stage (38), and the same holds in every period. Swapping
-                ' the two cases changes nothing, because each number appears only once in this
-                ' group.
-                Case 38
+                ' setpoint (37) then fan stage (38), and the same holds in every period.
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_1_FANCOIL
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.cbFanStagePeriod1, rcvBuf(regIndex - startAddress))
-                Case 37
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_1_SETPT_HEAT
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudSetPointPeriod1, rcvBuf(regIndex - startAddress))
-                Case 39
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_1_ECO_MODE
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.txtEcoModePeriod1, rcvBuf(regIndex - startAddress))
-                Case 40
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_2_STARTHOUR
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudStartHourPeriod2, rcvBuf(regIndex - startAddress))
-                Case 41
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_2_STARTMINUTE
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudStartMinutePeriod2, rcvBuf(regIndex - startAddress))
-                Case 43
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_2_FANCOIL
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.cbFanStagePeriod2, rcvBuf(regIndex - startAddress))
-                Case 42
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_2_SETPT_HEAT
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudSetPointPeriod2, rcvBuf(regIndex - startAddress))
-                Case 44
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_2_ECO_MODE
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.txtEcoModePeriod2, rcvBuf(regIndex - startAddress))
-                Case 45
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_3_STARTHOUR
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudStartHourPeriod3, rcvBuf(regIndex - startAddress))
-                Case 46
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_3_STARTMINUTE
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudStartMinutePeriod3, rcvBuf(regIndex - startAddress))
-                Case 48
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_3_FANCOIL
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.cbFanStagePeriod3, rcvBuf(regIndex - startAddress))
-                Case 47
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_3_SETPT_HEAT
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudSetPointPeriod3, rcvBuf(regIndex - startAddress))
-                Case 49
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_3_ECO_MODE
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.txtEcoModePeriod3, rcvBuf(regIndex - startAddress))
-                Case 50
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_4_STARTHOUR
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudStartHourPeriod4, rcvBuf(regIndex - startAddress))
-                Case 51
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_4_STARTMINUTE
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudStartMinutePeriod4, rcvBuf(regIndex - startAddress))
-                Case 53
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_4_FANCOIL
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.cbFanStagePeriod4, rcvBuf(regIndex - startAddress))
-                Case 52
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_4_SETPT_HEAT
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.nudSetPointPeriod4, rcvBuf(regIndex - startAddress))
-                Case 54
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC1_PERIOD_4_ECO_MODE
                     uctlTimeChannel1.WriteValueToCtrl(uctlTimeChannel1.txtEcoModePeriod4, rcvBuf(regIndex - startAddress))
-                Case 55
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_WEEKDAYMASK
                     ' Channel 2 starts 21 registers after channel 1 (34 + 21 = 55) and uses the
                     ' same layout.
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.txtTimeChannelText, rcvBuf(regIndex - startAddress))
-                Case 56
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_1_STARTHOUR
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudStartHourPeriod1, rcvBuf(regIndex - startAddress))
-                Case 57
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_1_STARTMINUTE
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudStartMinutePeriod1, rcvBuf(regIndex - startAddress))
-                Case 59
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_1_FANCOIL
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.cbFanStagePeriod1, rcvBuf(regIndex - startAddress))
-                Case 58
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_1_SETPT_HEAT
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudSetPointPeriod1, rcvBuf(regIndex - startAddress))
-                Case 60
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_1_ECO_MODE
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.txtEcoModePeriod1, rcvBuf(regIndex - startAddress))
-                Case 61
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_2_STARTHOUR
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudStartHourPeriod2, rcvBuf(regIndex - startAddress))
-                Case 62
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_2_STARTMINUTE
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudStartMinutePeriod2, rcvBuf(regIndex - startAddress))
-                Case 64
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_2_FANCOIL
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.cbFanStagePeriod2, rcvBuf(regIndex - startAddress))
-                Case 63
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_2_SETPT_HEAT
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudSetPointPeriod2, rcvBuf(regIndex - startAddress))
-                Case 65
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_2_ECO_MODE
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.txtEcoModePeriod2, rcvBuf(regIndex - startAddress))
-                Case 66
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_3_STARTHOUR
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudStartHourPeriod3, rcvBuf(regIndex - startAddress))
-                Case 67
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_3_STARTMINUTE
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudStartMinutePeriod3, rcvBuf(regIndex - startAddress))
-                Case 69
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_3_FANCOIL
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.cbFanStagePeriod3, rcvBuf(regIndex - startAddress))
-                Case 68
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_3_SETPT_HEAT
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudSetPointPeriod3, rcvBuf(regIndex - startAddress))
-                Case 70
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_3_ECO_MODE
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.txtEcoModePeriod3, rcvBuf(regIndex - startAddress))
-                Case 71
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_4_STARTHOUR
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudStartHourPeriod4, rcvBuf(regIndex - startAddress))
-                Case 72
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_4_STARTMINUTE
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudStartMinutePeriod4, rcvBuf(regIndex - startAddress))
-                Case 74
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_4_FANCOIL
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.cbFanStagePeriod4, rcvBuf(regIndex - startAddress))
-                Case 73
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_4_SETPT_HEAT
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.nudSetPointPeriod4, rcvBuf(regIndex - startAddress))
-                Case 75
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC2_PERIOD_4_ECO_MODE
                     uctlTimeChannel2.WriteValueToCtrl(uctlTimeChannel2.txtEcoModePeriod4, rcvBuf(regIndex - startAddress))
-                Case 76
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_WEEKDAYMASK
                     ' Channel 3 starts at 55 + 21 = 76. Its last register, the period 4 eco mode,
                     ' is 76 + 1 + 15 + 4 = 96.
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.txtTimeChannelText, rcvBuf(regIndex - startAddress))
-                Case 77
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_1_STARTHOUR
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudStartHourPeriod1, rcvBuf(regIndex - startAddress))
-                Case 78
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_1_STARTMINUTE
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudStartMinutePeriod1, rcvBuf(regIndex - startAddress))
-                Case 80
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_1_FANCOIL
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.cbFanStagePeriod1, rcvBuf(regIndex - startAddress))
-                Case 79
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_1_SETPT_HEAT
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudSetPointPeriod1, rcvBuf(regIndex - startAddress))
-                Case 81
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_1_ECO_MODE
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.txtEcoModePeriod1, rcvBuf(regIndex - startAddress))
-                Case 82
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_2_STARTHOUR
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudStartHourPeriod2, rcvBuf(regIndex - startAddress))
-                Case 83
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_2_STARTMINUTE
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudStartMinutePeriod2, rcvBuf(regIndex - startAddress))
-                Case 85
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_2_FANCOIL
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.cbFanStagePeriod2, rcvBuf(regIndex - startAddress))
-                Case 84
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_2_SETPT_HEAT
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudSetPointPeriod2, rcvBuf(regIndex - startAddress))
-                Case 86
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_2_ECO_MODE
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.txtEcoModePeriod2, rcvBuf(regIndex - startAddress))
-                Case 87
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_3_STARTHOUR
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudStartHourPeriod3, rcvBuf(regIndex - startAddress))
-                Case 88
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_3_STARTMINUTE
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudStartMinutePeriod3, rcvBuf(regIndex - startAddress))
-                Case 90
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_3_FANCOIL
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.cbFanStagePeriod3, rcvBuf(regIndex - startAddress))
-                Case 89
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_3_SETPT_HEAT
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudSetPointPeriod3, rcvBuf(regIndex - startAddress))
-                Case 91
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_3_ECO_MODE
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.txtEcoModePeriod3, rcvBuf(regIndex - startAddress))
-                Case 92
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_4_STARTHOUR
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudStartHourPeriod4, rcvBuf(regIndex - startAddress))
-                Case 93
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_4_STARTMINUTE
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudStartMinutePeriod4, rcvBuf(regIndex - startAddress))
-                Case 95
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_4_FANCOIL
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.cbFanStagePeriod4, rcvBuf(regIndex - startAddress))
-                Case 94
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_4_SETPT_HEAT
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.nudSetPointPeriod4, rcvBuf(regIndex - startAddress))
-                Case 96
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_TC3_PERIOD_4_ECO_MODE
                     uctlTimeChannel3.WriteValueToCtrl(uctlTimeChannel3.txtEcoModePeriod4, rcvBuf(regIndex - startAddress))
                 ' These settings are shown for every firmware version and variant, unlike the
                 ' version-tested registers that follow.
@@ -276,58 +270,58 @@ Partial Public Class JOY_MB_FC_DevDesc
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbMaxHeatLoad, rcvBuf(regIndex - startAddress))
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MAX_LOAD_COOL
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbMaxCoolLoad, rcvBuf(regIndex - startAddress))
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_PROPORTIONAL_BAND_HEAT)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_PROPORTIONAL_BAND_HEAT
                     ' From here on each register is shown only when g_swVersion is at least the
                     ' named T_SW_VERSIONS. For older firmware the received value is dropped, not
                     ' written as zero, so the control keeps whatever it held before.
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudProportionalBandHeat, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_RESET_TIME_HEAT)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_RESET_TIME_HEAT
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudResetTimeHeat, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_MIN_ACTUATING_VALUE_HEAT)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MIN_ACTUATING_VALUE_HEAT
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudMinActuatingValueHeat, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_MAX_ACTUATING_VALUE_HEAT)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MAX_ACTUATING_VALUE_HEAT
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudMaxActuatingValueHeat, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_MIN_ACTUATING_VALUE_BEHAVE)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MIN_ACTUATING_VALUE_BEHAVE
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.cbActuatingValueBehaviour, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_PWM_CYCLE_TIME)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_PWM_CYCLE_TIME
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudPwmCycleTime, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_HEAT_CONTROLLER_FUNCTIONALITY)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_HEAT_CONTROLLER_FUNCTIONALITY
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.cbHeatControllerFunctionality, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_COOL_CONTROLLER_FUNCTIONALITY)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_COOL_CONTROLLER_FUNCTIONALITY
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.cbCoolControllerFunctionality, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_STEPS)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_STEPS
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.cbFanCoilSteps, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_MINIMUM)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_MINIMUM
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFancoilMinimum, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_MAXIMUM)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_MAXIMUM
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFancoilMaximum, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_START_UP_TIME)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_START_UP_TIME
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFancoilStartupTime, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_SHOW_SETPOINT_ADJUSTMENT)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SHOW_SETPOINT_ADJUSTMENT
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbShowSetpointAdjustment, rcvBuf(regIndex - startAddress))
                     End If
@@ -342,52 +336,52 @@ Partial Public Class JOY_MB_FC_DevDesc
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_4_x Then
                         uctlDisplay1.WriteValueToCtrl(uctlKey1.cbParamMenuEnable, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_PROPORTIONAL_BAND_COOL)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_PROPORTIONAL_BAND_COOL
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_4_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudProportionalBandCool, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_RESET_TIME_COOL)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_RESET_TIME_COOL
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_4_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudResetTimeCool, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_MIN_ACTUATING_VALUE_COOL)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MIN_ACTUATING_VALUE_COOL
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_4_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudMinActuatingValueCool, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_MAX_ACTUATING_VALUE_COOL)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MAX_ACTUATING_VALUE_COOL
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_4_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudMaxActuatingValueCool, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_SWITCH_BEHAVIOUR_FAN)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SWITCH_BEHAVIOUR_FAN
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_4_x Then
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudSwitchBehaviourFan, rcvBuf(regIndex - startAddress))
                     End If
                     'device version 1.6 
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_STATE_AFTER_RESET)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_STATE_AFTER_RESET
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_5_x Then
                         uctlCommon1.WriteValueToCtrl(uctlCommon1.cbDeviceStateAfterReset, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_VALUES_AFTER_RESET)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_VALUES_AFTER_RESET
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_5_x Then
                         uctlCommon1.WriteValueToCtrl(uctlCommon1.cbValuesAfterReset, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_HEAT_RELAY_DIRECTION)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_HEAT_RELAY_DIRECTION
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_5_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.cbHeatRelayDirection, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_COOL_RELAY_DIRECTION)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_COOL_RELAY_DIRECTION
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_5_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.cbCoolRelayDirection, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_FAN_KEY_AUTO)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FAN_KEY_AUTO
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_5_x Then
                         uctlKey1.WriteValueToCtrl(uctlKey1.cbFanKeyAuto, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_OFFSET_BEHAVIOUR)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_OFFSET_BEHAVIOUR
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_5_x Then
                         uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.cbSetOffsetBehaviour, rcvBuf(regIndex - startAddress))
                     End If
-                Case (T_ADDRESS_CONFIGREG.MB_CR_REGOS_OCCUPIED_ECO_CONTEXT)
+                Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_OCCUPIED_ECO_CONTEXT
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_5_x Then
 
                         uctlCommon1.WriteValueToCtrl(uctlCommon1.cbOccupEcoContext, rcvBuf(regIndex - startAddress))

@@ -153,15 +153,15 @@ Partial Public Class JOY_MB_FC_DevDesc
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.lblWindowContactValue, rcvBuf(i - startAddress))
                     Exit Select
                 Case T_ADDRESS_INPUTREG.MB_IR_REGOS_CTR_Y
-                    ' This register is shown only when g_swVersion is 2 or higher. For lower
-                    ' versions the received value is ignored and the label is left unchanged. The
-                    ' controller mode register below follows the same rule.
-                    If g_swVersion >= 2 Then
+                    ' This register is shown only from firmware 1.1.x on. For lower versions the
+                    ' received value is ignored and the label is left unchanged. The controller
+                    ' mode register below follows the same rule.
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.lblActuatingValue, rcvBuf(i - startAddress))
                     End If
                     Exit Select
                 Case T_ADDRESS_INPUTREG.MB_IR_REGOS_CTR_STATE
-                    If g_swVersion >= 2 Then
+                    If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.lblControllerModeValue, rcvBuf(i - startAddress))
                     End If
                     Exit Select

@@ -1,9 +1,7 @@
 Partial Public Class JOY_MB_FC_DevDesc
 
     ''' <summary>
-    ''' Reads the register defined in the memory layout from the configuration page of the controller
-    ''' For HR registers only.
-    ''' Uses the Controller Value as source data, not the value on the user interface!
+    ''' Builds the configuration registers of the memory layout from the values on the screens.
     ''' </summary>
     ''' <param name="startAddress">Start address to read from</param>
     ''' <param name="numRegisters">Number of registers to read</param>
@@ -18,7 +16,7 @@ Partial Public Class JOY_MB_FC_DevDesc
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FIRMWARE_VERSION
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.tbFirmware)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_DEVICE_LOCATION
-                    If (base.g_subdevice = base.T_SUBDEVICE.HC_6WV) Or (base.g_subdevice = base.T_SUBDEVICE.HC_3AO_6WV) Or (base.g_subdevice = base.T_SUBDEVICE.JOY_3AO) Then
+                    If (g_subdevice = T_SUBDEVICE.HC_6WV) Or (g_subdevice = T_SUBDEVICE.HC_3AO_6WV) Or (g_subdevice = T_SUBDEVICE.JOY_3AO) Then
                         retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cb6WvType)
                     Else
                         retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.nudLocation)
@@ -70,7 +68,7 @@ Partial Public Class JOY_MB_FC_DevDesc
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_STAGES
                     retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.cbNrOfFanStages)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_CTR_STAGE1_TRESHOLD
-                    If base.g_subdevice = T_SUBDEVICE.THREE_STAGES_FANCOIL Then
+                    If g_subdevice = T_SUBDEVICE.THREE_STAGES_FANCOIL Then
                         retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudFanStage1Treshold)
                     Else
                         retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudMaxFanOutputAtTemperature)
@@ -224,85 +222,85 @@ Partial Public Class JOY_MB_FC_DevDesc
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MAX_LOAD_COOL
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbMaxCoolLoad)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_PROPORTIONAL_BAND_HEAT
-                    If base.g_swVersion < 2 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_1_x Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudProportionalBandHeat)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_RESET_TIME_HEAT
-                    If base.g_swVersion < 2 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_1_x Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudResetTimeHeat)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MIN_ACTUATING_VALUE_HEAT
-                    If base.g_swVersion < 2 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_1_x Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudMinActuatingValueHeat)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MAX_ACTUATING_VALUE_HEAT
-                    If base.g_swVersion < 2 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_1_x Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudMaxActuatingValueHeat)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MIN_ACTUATING_VALUE_BEHAVE
-                    If base.g_swVersion < 2 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_1_x Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbActuatingValueBehaviour)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_PWM_CYCLE_TIME
-                    If base.g_swVersion < 2 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_1_x Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudPwmCycleTime)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_HEAT_CONTROLLER_FUNCTIONALITY
-                    If base.g_swVersion < 2 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_1_x Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbHeatControllerFunctionality)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_COOL_CONTROLLER_FUNCTIONALITY
-                    If base.g_swVersion < 2 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_1_x Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbCoolControllerFunctionality)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_STEPS
-                    If base.g_swVersion < 2 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_1_x Then Continue For
                     retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.cbFanCoilSteps)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_MINIMUM
-                    If base.g_swVersion < 2 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_1_x Then Continue For
                     retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudFancoilMinimum)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_MAXIMUM
-                    If base.g_swVersion < 2 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_1_x Then Continue For
                     retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudFancoilMaximum)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FANCOIL_START_UP_TIME
-                    If base.g_swVersion < 2 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_1_x Then Continue For
                     retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudFancoilStartupTime)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SHOW_SETPOINT_ADJUSTMENT
-                    If base.g_swVersion < 2 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_1_x Then Continue For
                     retval(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.cbShowSetpointAdjustment)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_KEY_CENTER_CENTER_SF
-                    If base.g_swVersion < 4 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_3_x Then Continue For
                     retval(i - startAddress) = uctlKey1.ReadValueFromCtrl(uctlKey1.cbKeyCenterCenter)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_PARAM_MENU_ENABLE
-                    If base.g_swVersion < 5 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_4_x Then Continue For
                     retval(i - startAddress) = uctlKey1.ReadValueFromCtrl(uctlKey1.cbParamMenuEnable)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_PROPORTIONAL_BAND_COOL
-                    If base.g_swVersion < 5 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_4_x Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudProportionalBandCool)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_RESET_TIME_COOL
-                    If base.g_swVersion < 5 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_4_x Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudResetTimeCool)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MIN_ACTUATING_VALUE_COOL
-                    If base.g_swVersion < 5 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_4_x Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudMinActuatingValueCool)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_MAX_ACTUATING_VALUE_COOL
-                    If base.g_swVersion < 5 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_4_x Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudMaxActuatingValueCool)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_SWITCH_BEHAVIOUR_FAN
-                    If base.g_swVersion < 5 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_4_x Then Continue For
                     retval(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudSwitchBehaviourFan)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_STATE_AFTER_RESET
-                    If base.g_swVersion < 6 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_5_x Then Continue For
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbDeviceStateAfterReset)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_VALUES_AFTER_RESET
-                    If base.g_swVersion < 6 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_5_x Then Continue For
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbValuesAfterReset)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_HEAT_RELAY_DIRECTION
-                    If base.g_swVersion < 6 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_5_x Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbHeatRelayDirection)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_COOL_RELAY_DIRECTION
-                    If base.g_swVersion < 6 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_5_x Then Continue For
                     retval(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbCoolRelayDirection)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_FAN_KEY_AUTO
-                    If base.g_swVersion < 6 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_5_x Then Continue For
                     retval(i - startAddress) = uctlKey1.ReadValueFromCtrl(uctlKey1.cbFanKeyAuto)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_OFFSET_BEHAVIOUR
-                    If base.g_swVersion < 6 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_5_x Then Continue For
                     retval(i - startAddress) = uctlSetpoint1.ReadValueFromCtrl(uctlSetpoint1.cbSetOffsetBehaviour)
                 Case T_ADDRESS_CONFIGREG.MB_CR_REGOS_OCCUPIED_ECO_CONTEXT
-                    If base.g_swVersion < 6 Then Continue For
+                    If g_swVersion < T_SW_VERSIONS.VERSION_1_5_x Then Continue For
                     retval(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbOccupEcoContext)
             End Select
 

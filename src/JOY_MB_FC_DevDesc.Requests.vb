@@ -192,19 +192,20 @@ Partial Public Class JOY_MB_FC_DevDesc
         Dim RegisterValue() As UInt16
         Dim reqNumRegsMax As UInt16
 
-        ' Restarts at register 0 unless sendState is 0. The firmware revision spans registers 0
-        ' and 1 only, so at most 2 registers are requested and the 40 cap never applies.
-        If g_lastReq.sendState <> 0 Then
+        ' Restarts at register 0 unless a configuration read is under way. The firmware revision
+        ' spans registers 0 and 1 only, so at most 2 registers are requested and the 40 cap never
+        ' applies.
+        If g_lastReq.sendState <> T_STATE.REQ_READ_CONFIG_REGS Then
 
-            g_lastReq.nextAddrToRead = 0
-            g_lastReq.cntCharsToRead = 2 - g_lastReq.nextAddrToRead
+            g_lastReq.nextAddrToRead = START_READCONFIGREG
+            g_lastReq.cntCharsToRead = START_CONFIGREG - g_lastReq.nextAddrToRead
 
             g_lastReq.sendState = T_STATE.REQ_READ_CONFIG_REGS
         End If
         ' 40 Register (80 Byte) können jeweils gelesen werden
-        reqNumRegsMax = 2 - g_lastReq.nextAddrToRead
-        If reqNumRegsMax > 40 Then
-            reqNumRegsMax = 40
+        reqNumRegsMax = START_CONFIGREG - g_lastReq.nextAddrToRead
+        If reqNumRegsMax > MAX_REGISTERS_TO_READ Then
+            reqNumRegsMax = MAX_REGISTERS_TO_READ
         End If
         Try
             ' Timer stoppen
@@ -214,16 +215,15 @@ Partial Public Class JOY_MB_FC_DevDesc
             RegisterValue = master.ReadHoldingRegisters(CByte(slaveId),
                                                        CUShort(g_lastReq.nextAddrToRead),
                                                        reqNumRegsMax)
-            ' The third argument tags the block: 0 here and for configuration, 3 for holding
-            ' registers, 4 for input registers.
+            ' The third argument tags the block: the firmware registers count as configuration.
             My.Forms.frmMain.g_ModBusDevDesc.AnalyzeResponse(g_lastReq.nextAddrToRead,
                                                      reqNumRegsMax,
-                                                     0, RegisterValue)
+                                                     T_REGISTER_ENUM.CONFIGREGS, RegisterValue)
 
             ' Advance by the count actually requested, so the next call continues where this block
             ' ended.
             g_lastReq.nextAddrToRead += reqNumRegsMax                                  'Adressbereich erhöhen
-            g_lastReq.cntCharsToRead = 2 - g_lastReq.nextAddrToRead           'Anzahl auf zulesende Bytes veringern
+            g_lastReq.cntCharsToRead = START_CONFIGREG - g_lastReq.nextAddrToRead           'Anzahl auf zulesende Bytes veringern
 
             My.Forms.frmMain.Tm_PollDevice.Start()
             My.Forms.frmMain.Tm_PollDevice.Enabled = True
@@ -248,11 +248,11 @@ Partial Public Class JOY_MB_FC_DevDesc
         Dim reqNumRegsMax As UInt16
         Dim RegisterValue() As UInt16
 
-        ' Same rule as for the firmware read: the sequence goes back to register 0 unless
-        ' sendState is 0.
-        If g_lastReq.sendState <> 0 Then
+        ' Same rule as for the firmware read: the sequence goes back to register 0 unless a
+        ' configuration read is under way.
+        If g_lastReq.sendState <> T_STATE.REQ_READ_CONFIG_REGS Then
 
-            g_lastReq.nextAddrToRead = 0
+            g_lastReq.nextAddrToRead = START_READCONFIGREG
             g_lastReq.cntCharsToRead = END_CONFIGREG - g_lastReq.nextAddrToRead 'enum
 
             g_lastReq.sendState = T_STATE.REQ_READ_CONFIG_REGS
@@ -261,8 +261,8 @@ Partial Public Class JOY_MB_FC_DevDesc
         reqNumRegsMax = END_CONFIGREG - g_lastReq.nextAddrToRead
         ' Each call moves one block only. Example: with END_CONFIGREG = 100 three calls read 0-39,
         ' 40-79 and 80-99, leaving cntCharsToRead at 60, 20 and 0.
-        If reqNumRegsMax > 40 Then
-            reqNumRegsMax = 40
+        If reqNumRegsMax > MAX_REGISTERS_TO_READ Then
+            reqNumRegsMax = MAX_REGISTERS_TO_READ
         End If
         Try
             ' Timer stoppen
@@ -270,8 +270,8 @@ Partial Public Class JOY_MB_FC_DevDesc
             My.Forms.frmMain.Tm_PollDevice.Enabled = False
 
             RegisterValue = master.ReadHoldingRegisters(CByte(slaveId), CUShort(g_lastReq.nextAddrToRead), reqNumRegsMax)
-            ' 0 marks the block as configuration even though it is read with ReadHoldingRegisters.
-            My.Forms.frmMain.g_ModBusDevDesc.AnalyzeResponse(g_lastReq.nextAddrToRead, reqNumRegsMax, 0, RegisterValue)
+            ' The block counts as configuration even though it is read with ReadHoldingRegisters.
+            My.Forms.frmMain.g_ModBusDevDesc.AnalyzeResponse(g_lastReq.nextAddrToRead, reqNumRegsMax, T_REGISTER_ENUM.CONFIGREGS, RegisterValue)
 
             g_lastReq.nextAddrToRead += reqNumRegsMax                                  'Adressbereich erhöhen
             g_lastReq.cntCharsToRead = END_CONFIGREG - g_lastReq.nextAddrToRead           'Anzahl auf zulesende Bytes veringern
@@ -312,8 +312,8 @@ Partial Public Class JOY_MB_FC_DevDesc
         ' Precondition: nextAddrToRead must not pass END_HOLDREG. At END_HOLDREG the count is 0.
         ' Beyond it the negative difference overflows UInt16 before the Try, so the exception is
         ' not handled here. The same holds for the other read and write sequences.
-        If reqNumRegsMax > 40 Then
-            reqNumRegsMax = 40
+        If reqNumRegsMax > MAX_REGISTERS_TO_READ Then
+            reqNumRegsMax = MAX_REGISTERS_TO_READ
         End If
 
         Try
@@ -322,8 +322,7 @@ Partial Public Class JOY_MB_FC_DevDesc
 
             ' Modbus master read holding register
             RegisterValue = master.ReadHoldingRegisters(CByte(slaveId), CUShort(g_lastReq.nextAddrToRead), reqNumRegsMax)
-            ' 3 tags the response as holding registers.
-            My.Forms.frmMain.g_ModBusDevDesc.AnalyzeResponse(g_lastReq.nextAddrToRead, reqNumRegsMax, 3, RegisterValue)
+            My.Forms.frmMain.g_ModBusDevDesc.AnalyzeResponse(g_lastReq.nextAddrToRead, reqNumRegsMax, T_REGISTER_ENUM.HOLDINGREGS, RegisterValue)
 
             g_lastReq.nextAddrToRead += reqNumRegsMax                                  'Adressbereich erhöhen
             g_lastReq.cntCharsToRead = END_HOLDREG - g_lastReq.nextAddrToRead           'Anzahl auf zu lesende Bytes veringern
@@ -363,8 +362,8 @@ Partial Public Class JOY_MB_FC_DevDesc
         End If
         ' 40 Register (80 Byte) können jeweils gelesen werden
         reqNumRegsMax = END_INPUTREG - g_lastReq.nextAddrToRead
-        If reqNumRegsMax > 40 Then
-            reqNumRegsMax = 40
+        If reqNumRegsMax > MAX_REGISTERS_TO_READ Then
+            reqNumRegsMax = MAX_REGISTERS_TO_READ
         End If
         Try
             My.Forms.frmMain.Tm_PollDevice.Stop()
@@ -372,8 +371,7 @@ Partial Public Class JOY_MB_FC_DevDesc
 
             ' Modbus master read input register
             RegisterValue = master.ReadInputRegisters(CByte(slaveId), CUShort(g_lastReq.nextAddrToRead), reqNumRegsMax)
-            ' 4 tags the response as input registers.
-            My.Forms.frmMain.g_ModBusDevDesc.AnalyzeResponse(g_lastReq.nextAddrToRead, reqNumRegsMax, 4, RegisterValue)
+            My.Forms.frmMain.g_ModBusDevDesc.AnalyzeResponse(g_lastReq.nextAddrToRead, reqNumRegsMax, T_REGISTER_ENUM.INPUTREGS, RegisterValue)
 
             g_lastReq.nextAddrToRead += reqNumRegsMax                                  'Adressbereich erhöhen
             g_lastReq.cntCharsToRead = END_INPUTREG - g_lastReq.nextAddrToRead           'Anzahl auf zu lesende Bytes veringern
@@ -407,15 +405,15 @@ Partial Public Class JOY_MB_FC_DevDesc
 
             ' Writing starts at 2. Registers 0 and 1 hold the firmware revision read by
             ' sio_readFirmwareRevision and are not written here.
-            g_lastReq.nextAddrToWrite = 2 'Enum des ersten Registers
+            g_lastReq.nextAddrToWrite = START_CONFIGREG 'Enum des ersten Registers
             g_lastReq.cntCharsToWrite = END_CONFIGREG - g_lastReq.nextAddrToWrite 'enum
 
             g_lastReq.sendState = T_STATE.REQ_WRITE_CONFIG_REGS
         End If
         ' 40 Register (80 Byte) können jeweils gelesen werden
         reqNumRegsMax = END_CONFIGREG - g_lastReq.nextAddrToWrite
-        If reqNumRegsMax > 40 Then
-            reqNumRegsMax = 40
+        If reqNumRegsMax > MAX_REGISTERS_TO_WRITE Then
+            reqNumRegsMax = MAX_REGISTERS_TO_WRITE
         End If
 
         Try

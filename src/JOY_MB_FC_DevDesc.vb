@@ -484,7 +484,7 @@ Imports System.ComponentModel
          ' repeated runs from 0 to 5 here, so a failing request is resent up to six times before
          ' the read is abandoned. A good tick resets it to 0, while errorCntr keeps the total
          ' until StopReadDevice.
-         If g_cntrlTmPoll.repeated <= 5 Then 'repeat 5 times
+         If g_cntrlTmPoll.repeated <= MAX_REPEAT Then 'repeat 5 times
             Select Case state
                Case T_STATE.REQ_READ_CONFIG_REGS
                   sio_readConfigurationParam(Convert.ToInt32(uctlModBusParam1.nudDevAddress.Value))
@@ -555,7 +555,7 @@ Imports System.ComponentModel
       Else
          ' Same retry rule as PollDevice: the request in sendState is resent up to six times, then
          ' the write is stopped with a message.
-         If g_cntrlTmWriteValues.repeated <= 5 Then 'repeat 5 times
+         If g_cntrlTmWriteValues.repeated <= MAX_REPEAT Then 'repeat 5 times
             Select Case state
                Case T_STATE.REQ_WRITE_CONFIG_REGS
                   sio_writeConfigurationRegs(Convert.ToInt32(uctlModBusParam1.nudDevAddress.Value))
