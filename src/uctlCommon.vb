@@ -477,9 +477,9 @@ Partial Public Class uctlCommon
             Case (64)
                 Return (1)
             Case (255)              ' New in Version 0.3
-                ' Register 255 (the third item) only exists from g_swVersion 3 on. Older versions
+                ' Register 255 (the third item) only exists from firmware 1.2.x on. Older versions
                 ' show it as the first item.
-                If g_swVersion >= 03 Then
+                If g_swVersion >= T_SW_VERSIONS.VERSION_1_2_x Then
                     Return (2)
                 Else
                     Return (0)
@@ -497,7 +497,7 @@ Partial Public Class uctlCommon
             Case (1)
                 Return (64)
             Case (2)            ' New in Version 0.3
-                ' Index 2 is the item that SetVersionDependentControlItems adds for g_swVersion 3
+                ' Index 2 is the item that SetVersionDependentControlItems adds for firmware 1.2.x
                 ' and later.
                 Return (255)
             Case Else
@@ -512,9 +512,9 @@ Partial Public Class uctlCommon
             Case (1)
                 Return (1)
             ' Same rule as calculateFormatHourIndex: 255 maps to the third item only from
-            ' g_swVersion 3 on.
+            ' firmware 1.2.x on.
             Case (255)              ' New in Version 0.3
-                If g_swVersion >= 03 Then
+                If g_swVersion >= T_SW_VERSIONS.VERSION_1_2_x Then
                     Return (2)
                 Else
                     Return (0)
@@ -1073,10 +1073,10 @@ Partial Public Class uctlCommon
     ''' </summary>
     Public Sub SetVersionDependentControlItems()
         Dim selIndex As Short
-        If (g_swVersion < 2) Then
+        If (g_swVersion < T_SW_VERSIONS.VERSION_1_1_x) Then
             selIndex = 0
             ' Without keycard items the universal input holds 11 entries, so register codes 11 and
-            ' 12 cannot be shown below g_swVersion 2.
+            ' 12 cannot be shown below firmware 1.1.x.
             cbUniversalInput.Items.Clear()
             cbUniversalInput.Items.Add("Nicht verwendet")
             cbUniversalInput.Items.Add("Ext.Sensor(NTC10k)")
@@ -1134,7 +1134,7 @@ Partial Public Class uctlCommon
             End If
         Else
             selIndex = 0
-            ' From g_swVersion 2 on, the universal input has 13 entries, and items 11 and 12 are
+            ' From firmware 1.1.x on, the universal input has 13 entries, and items 11 and 12 are
             ' the keycard codes.
             cbUniversalInput.Items.Clear()
             cbUniversalInput.Items.Add("Nicht verwendet")
@@ -1202,7 +1202,7 @@ Partial Public Class uctlCommon
 
         End If
 
-        If (g_swVersion < 3) Then
+        If (g_swVersion < T_SW_VERSIONS.VERSION_1_2_x) Then
             ' The previous selection is kept across the rebuild. The third item "Aus" is not in
             ' these lists and shows as the first, as calculateFormatHourIndex does for 255.
             selIndex = cbFormatHour.SelectedIndex
@@ -1227,7 +1227,7 @@ Partial Public Class uctlCommon
         Else
             ' >= 0.3
             selIndex = cbFormatHour.SelectedIndex
-            ' From g_swVersion 3 on, a third "Aus"/"Off" item is added. It matches register 255 in
+            ' From firmware 1.2.x on, a third "Aus"/"Off" item is added. It matches register 255 in
             ' the index mappings.
             cbFormatHour.Items.Clear()
             cbFormatHour.Items.Add("24h(pm)")
@@ -1254,8 +1254,8 @@ Partial Public Class uctlCommon
         End If
 
         'Firmware 0.6 newly added texts
-        If (g_swVersion < 6) Then
-            ' The reset-behaviour and ECO settings are only shown from g_swVersion 6 on.
+        If (g_swVersion < T_SW_VERSIONS.VERSION_1_5_x) Then
+            ' The reset-behaviour and ECO settings are only shown from firmware 1.5.x on.
             lblValuesAfterReset.Visible = False
             lblDeviceStateAfterReset.Visible = False
             lblOccupEcoContext.Visible = False

@@ -373,13 +373,13 @@ Public Class uctlDisplay
 
             'combobox
 
-            Dim shs As Short = cbShowMainScreen.SelectedIndex
+            Dim selIndex As Short = cbShowMainScreen.SelectedIndex
             ' Clear resets the selection, so the previous index is saved first and restored
             ' afterwards.
             cbShowMainScreen.Items.Clear()
             cbShowMainScreen.Items.Add("Room temperature")
             cbShowMainScreen.Items.Add("Setpoint")
-            cbShowMainScreen.SelectedIndex = shs
+            cbShowMainScreen.SelectedIndex = selIndex
 
             ' The footer items are overwritten in place, which keeps each selected index. This
             ' relies on the six designer items in each footer list.
@@ -503,8 +503,8 @@ Public Class uctlDisplay
     End Sub
 
     Public Sub SetVersionDependentControlItems()
-        Dim shs As Short
-        ' Setpoint adjustment is shown only from V009 on.
+        Dim selIndex As Short
+        ' Setpoint adjustment is shown only from firmware 1.1.x on.
         If g_swVersion < T_SW_VERSIONS.VERSION_1_1_x Then
             lblShowSetpointAdjustment.Visible = False
             cbShowSetpointAdjustment.Visible = False
@@ -512,28 +512,26 @@ Public Class uctlDisplay
             lblShowSetpointAdjustment.Visible = True
             cbShowSetpointAdjustment.Visible = True
             If g_intLanguageLCID = 1033 Then
-                If g_intLanguageLCID = 1033 Then
-                    lblShowSetpointAdjustment.Text = "Show setpoint adjustment"
-                    cbShowSetpointAdjustment.Items.Clear()
-                    cbShowSetpointAdjustment.Items.Add("Offset")
-                    cbShowSetpointAdjustment.Items.Add("Setpoint")
-                    cbShowSetpointAdjustment.Items.Add("Stages")
-                    ' This replaces the list and selects item 0, so a value written into this
-                    ' control before this call is lost.
-                    cbShowSetpointAdjustment.SelectedIndex = 0
+                lblShowSetpointAdjustment.Text = "Show setpoint adjustment"
+                cbShowSetpointAdjustment.Items.Clear()
+                cbShowSetpointAdjustment.Items.Add("Offset")
+                cbShowSetpointAdjustment.Items.Add("Setpoint")
+                cbShowSetpointAdjustment.Items.Add("Stages")
+                ' This replaces the list and selects item 0, so a value written into this
+                ' control before this call is lost.
+                cbShowSetpointAdjustment.SelectedIndex = 0
 
-                End If
             End If
         End If
 
 
-        ' Before V010 the main screen offers two entries and the selection is forced to 0.
+        ' Before firmware 1.2.x the main screen offers two entries and the selection is forced to 0.
         If g_swVersion < T_SW_VERSIONS.VERSION_1_2_x Then
-            shs = 0
+            selIndex = 0
             cbShowMainScreen.Items.Clear()
             cbShowMainScreen.Items.Add("Raumtemperatur")
             cbShowMainScreen.Items.Add("Sollwert")
-            cbShowMainScreen.SelectedIndex = shs
+            cbShowMainScreen.SelectedIndex = selIndex
 
             If g_intLanguageLCID = 1033 Then
                 cbShowMainScreen.Items(0) = "Room temperature"
@@ -543,14 +541,14 @@ Public Class uctlDisplay
             End If
         Else
 
-            ' From V010 there are three entries and the previous selection is kept. Index 2 is
+            ' From firmware 1.2.x there are three entries and the previous selection is kept. Index 2 is
             ' valid only in this branch.
-            shs = cbShowMainScreen.SelectedIndex
+            selIndex = cbShowMainScreen.SelectedIndex
             cbShowMainScreen.Items.Clear()
             cbShowMainScreen.Items.Add("Raumtemperatur")
             cbShowMainScreen.Items.Add("Sollwert absolut")
             cbShowMainScreen.Items.Add("Sollwert relativ")
-            cbShowMainScreen.SelectedIndex = shs
+            cbShowMainScreen.SelectedIndex = selIndex
 
             If g_intLanguageLCID = 1033 Then
                 cbShowMainScreen.Items(0) = "Room temperature"

@@ -294,16 +294,16 @@ Public Class uctlKey
     End Sub
 
     ''' <summary>
-    ''' Thresholds: the center key needs version 4, the parameter-menu lock needs version 5, and the
-    ''' fan-key AUTO option needs version 6 and is never shown on the 6WV variants.
+    ''' Thresholds: the center key needs firmware 1.3.x, the parameter-menu lock needs 1.4.x, and the
+    ''' fan-key AUTO option needs 1.5.x and is never shown on the 6WV variants.
     ''' </summary>
     Public Sub SetVersionDependentControlItems()
 
-        ' Hidden first so that firmware older than version 5 leaves it hidden.
+        ' Hidden first so that firmware older than 1.4.x leaves it hidden.
         cbParamMenuEnable.Visible = False
         lblParamMenuEnable.Visible = False
 
-        If (g_swVersion >= 4) Then
+        If (g_swVersion >= T_SW_VERSIONS.VERSION_1_3_x) Then
             cbKeyCenterCenter.Visible = True
             lblKeyCenterCenter.Visible = True
 
@@ -312,7 +312,7 @@ Public Class uctlKey
             lblKeyCenterCenter.Visible = False
         End If
 
-        If (g_swVersion >= 5) Then
+        If (g_swVersion >= T_SW_VERSIONS.VERSION_1_4_x) Then
             cbParamMenuEnable.Visible = True
             lblParamMenuEnable.Visible = True
 
@@ -328,7 +328,7 @@ Public Class uctlKey
         End If
 
 
-        If (g_swVersion < 6) Or (g_subdevice = T_SUBDEVICE.HC_6WV) Or (g_subdevice = T_SUBDEVICE.HC_3AO_6WV) Then
+        If (g_swVersion < T_SW_VERSIONS.VERSION_1_5_x) Or (g_subdevice = T_SUBDEVICE.HC_6WV) Or (g_subdevice = T_SUBDEVICE.HC_3AO_6WV) Then
             lblFanKeyAuto.Visible = False
             cbFanKeyAuto.Visible = False
         Else

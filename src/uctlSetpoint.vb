@@ -312,7 +312,7 @@ Public Class uctlSetpoint
     End Sub
 
     Public Sub SetVersionDependentControlItems()
-        ' The offset behaviour setting is shown only for V6_0 and later.
+        ' The offset behaviour setting is shown only for firmware 1.5.x and later.
         If g_swVersion >= T_SW_VERSIONS.VERSION_1_5_x Then
             cbSetOffsetBehaviour.Visible = True
             lblSetOffsetBehaviour.Visible = True
