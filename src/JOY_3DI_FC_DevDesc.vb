@@ -9,7 +9,7 @@ Public Class JOY_3DI_FC_DevDesc
     ''' <summary>
     ''' Makes the given LCID the language the screens work in.
     ''' </summary>
-    Public Sub GetWorkingLanguage(ByVal lcid As Integer)
+    Public Sub SetWorkingLanguage(ByVal lcid As Integer)
         g_intLanguageLCID = lcid
     End Sub
 

@@ -125,61 +125,61 @@ Partial Public Class JOY_MB_FC_DevDesc
         Dim RegisterValue(numRegisters - 1) As UInt16
         ' RegisterValue has numRegisters elements (upper bound numRegisters - 1), all 0 until a
         ' case fills them. With numRegisters 0 the array is empty and the loop does not run.
-        Dim Loop1 As Integer
+        Dim i As Integer
 
         '--------------------------
         '   Holding Register
         '---------------------------
         'Neue Version  s. Datenblatt
-        For Loop1 = startAddress To startAddress + numRegisters - 1
+        For i = startAddress To startAddress + numRegisters - 1
             ' The slot index is the address minus startAddress, e.g. 257 read from 255 lands in
             ' slot 2. Addresses without a case keep 0.
-            Select Case Loop1
+            Select Case i
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_SETPOINT_BASE '255 'static final int MB_HR_REGOS_SETPOINT_BASE = 255;            // Setpoint (as temp * 255)
-                    RegisterValue(Loop1 - startAddress) = uctlSetpoint1.ReadValueFromCtrl(uctlSetpoint1.nudSetPointBaseInput)
+                    RegisterValue(i - startAddress) = uctlSetpoint1.ReadValueFromCtrl(uctlSetpoint1.nudSetPointBaseInput)
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_SETPOINT_OFFSET '256 '' static final int MB_HR_REGOS_SETPOINT_OFFSET = 256;            // setpoint offset (-20 to +20 * 255), total between min and max heating or cooling (0 to 51,000 as temp * 255
-                    RegisterValue(Loop1 - startAddress) = uctlSetpoint1.ReadValueFromCtrl(uctlSetpoint1.nudSetPointOffsetInput)
+                    RegisterValue(i - startAddress) = uctlSetpoint1.ReadValueFromCtrl(uctlSetpoint1.nudSetPointOffsetInput)
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_OCCUPANCY '257 ' static final int MB_HR_REGOS_OCCUPANCY = 257;
-                    RegisterValue(Loop1 - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbOccupancyInput)
+                    RegisterValue(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbOccupancyInput)
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DEWPOINT '258 'static final int MB_HR_REGOS_DEWPOINT = 258;
-                    RegisterValue(Loop1 - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbDewpointInput)
+                    RegisterValue(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbDewpointInput)
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_WINDOW '259 static final int MB_HR_REGOS_WINDOW = 259;
-                    RegisterValue(Loop1 - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbEnergyHoldOffInput)
+                    RegisterValue(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbEnergyHoldOffInput)
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_CHANGEOVER '260 'static final int MB_HR_REGOS_CHANGEOVER = 260;
-                    RegisterValue(Loop1 - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbChangeOverInput)
+                    RegisterValue(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbChangeOverInput)
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DEVICE_STATE '261 'static final int MB_HR_REGOS_DEVICE_STATE = 261;
-                    RegisterValue(Loop1 - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbDeviceState)
+                    RegisterValue(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbDeviceState)
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_KEYLOCK '262 'static final int MB_HR_REGOS_KEYLOCK = 262;
-                    RegisterValue(Loop1 - startAddress) = uctlKey1.ReadValueFromCtrl(uctlKey1.cbLockKeys)
+                    RegisterValue(i - startAddress) = uctlKey1.ReadValueFromCtrl(uctlKey1.cbLockKeys)
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_ALARM '263
-                    RegisterValue(Loop1 - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.cbxAlarm)
+                    RegisterValue(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.cbxAlarm)
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_TIME_HOUR '264
-                    RegisterValue(Loop1 - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudHour)
+                    RegisterValue(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudHour)
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_TIME_MINUTE '265
-                    RegisterValue(Loop1 - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudMinute)
+                    RegisterValue(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudMinute)
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DATE_DAY '266
-                    RegisterValue(Loop1 - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudDay)
+                    RegisterValue(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudDay)
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DATE_MONTH '267
-                    RegisterValue(Loop1 - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudMonth)
+                    RegisterValue(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudMonth)
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DATE_YEAR '268
-                    RegisterValue(Loop1 - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudYear)
+                    RegisterValue(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudYear)
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_HEAT_COOL '269 'static final int MB_HR_REGOS_HEAT_COOL = 269;
-                    RegisterValue(Loop1 - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbControllerModeInput)
+                    RegisterValue(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbControllerModeInput)
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_FANCOIL
                     If (g_subdevice = T_SUBDEVICE.THREE_STAGES_FANCOIL) Or (g_subdevice = T_SUBDEVICE.HC_6WV) Or (g_subdevice = T_SUBDEVICE.HC_3AO_6WV) Then
-                        RegisterValue(Loop1 - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.cbFanStageInput)
+                        RegisterValue(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.cbFanStageInput)
                     Else
-                        RegisterValue(Loop1 - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudFanStageInputEC)
+                        RegisterValue(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudFanStageInputEC)
                     End If
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_HEAT_OUTPUT '= 271
                     ' On other subdevices this slot keeps its default 0.
                     If (g_subdevice = T_SUBDEVICE.JOY_3AO) Or (g_subdevice = T_SUBDEVICE.HC_3AO_6WV) Then
-                        RegisterValue(Loop1 - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudDefaultHeatOutput)
+                        RegisterValue(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudDefaultHeatOutput)
                     End If
 
                 Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_COOL_OUTPUT '= 272
                     If (g_subdevice = T_SUBDEVICE.JOY_3AO) Or (g_subdevice = T_SUBDEVICE.HC_3AO_6WV) Then
-                        RegisterValue(Loop1 - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudDefaultCoolOutput)
+                        RegisterValue(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudDefaultCoolOutput)
                     End If
             End Select
         Next
@@ -198,7 +198,7 @@ Partial Public Class JOY_MB_FC_DevDesc
         If g_lastReq.sendState <> T_STATE.REQ_READ_CONFIG_REGS Then
 
             g_lastReq.nextAddrToRead = START_READCONFIGREG
-            g_lastReq.cntCharsToRead = START_CONFIGREG - g_lastReq.nextAddrToRead
+            g_lastReq.cntRegsToRead = START_CONFIGREG - g_lastReq.nextAddrToRead
 
             g_lastReq.sendState = T_STATE.REQ_READ_CONFIG_REGS
         End If
@@ -223,7 +223,7 @@ Partial Public Class JOY_MB_FC_DevDesc
             ' Advance by the count actually requested, so the next call continues where this block
             ' ended.
             g_lastReq.nextAddrToRead += reqNumRegsMax                                  'Adressbereich erhöhen
-            g_lastReq.cntCharsToRead = START_CONFIGREG - g_lastReq.nextAddrToRead           'Anzahl auf zulesende Bytes veringern
+            g_lastReq.cntRegsToRead = START_CONFIGREG - g_lastReq.nextAddrToRead           'Anzahl auf zulesende Register veringern
 
             My.Forms.frmMain.Tm_PollDevice.Start()
             My.Forms.frmMain.Tm_PollDevice.Enabled = True
@@ -253,14 +253,14 @@ Partial Public Class JOY_MB_FC_DevDesc
         If g_lastReq.sendState <> T_STATE.REQ_READ_CONFIG_REGS Then
 
             g_lastReq.nextAddrToRead = START_READCONFIGREG
-            g_lastReq.cntCharsToRead = END_CONFIGREG - g_lastReq.nextAddrToRead 'enum
+            g_lastReq.cntRegsToRead = END_CONFIGREG - g_lastReq.nextAddrToRead 'enum
 
             g_lastReq.sendState = T_STATE.REQ_READ_CONFIG_REGS
         End If
         ' 40 Register (80 Byte) können jeweils gelesen werden
         reqNumRegsMax = END_CONFIGREG - g_lastReq.nextAddrToRead
         ' Each call moves one block only. Example: with END_CONFIGREG = 100 three calls read 0-39,
-        ' 40-79 and 80-99, leaving cntCharsToRead at 60, 20 and 0.
+        ' 40-79 and 80-99, leaving cntRegsToRead at 60, 20 and 0.
         If reqNumRegsMax > MAX_REGISTERS_TO_READ Then
             reqNumRegsMax = MAX_REGISTERS_TO_READ
         End If
@@ -274,7 +274,7 @@ Partial Public Class JOY_MB_FC_DevDesc
             My.Forms.frmMain.g_ModBusDevDesc.AnalyzeResponse(g_lastReq.nextAddrToRead, reqNumRegsMax, T_REGISTER_ENUM.CONFIGREGS, RegisterValue)
 
             g_lastReq.nextAddrToRead += reqNumRegsMax                                  'Adressbereich erhöhen
-            g_lastReq.cntCharsToRead = END_CONFIGREG - g_lastReq.nextAddrToRead           'Anzahl auf zulesende Bytes veringern
+            g_lastReq.cntRegsToRead = END_CONFIGREG - g_lastReq.nextAddrToRead           'Anzahl auf zulesende Register veringern
 
 
             My.Forms.frmMain.Tm_PollDevice.Start()
@@ -303,7 +303,7 @@ Partial Public Class JOY_MB_FC_DevDesc
         If g_lastReq.sendState <> T_STATE.REQ_READ_HOLDING_REGS Then
 
             g_lastReq.nextAddrToRead = START_HOLDREG
-            g_lastReq.cntCharsToRead = END_HOLDREG - g_lastReq.nextAddrToRead 'enum
+            g_lastReq.cntRegsToRead = END_HOLDREG - g_lastReq.nextAddrToRead 'enum
 
             g_lastReq.sendState = T_STATE.REQ_READ_HOLDING_REGS
         End If
@@ -325,7 +325,7 @@ Partial Public Class JOY_MB_FC_DevDesc
             My.Forms.frmMain.g_ModBusDevDesc.AnalyzeResponse(g_lastReq.nextAddrToRead, reqNumRegsMax, T_REGISTER_ENUM.HOLDINGREGS, RegisterValue)
 
             g_lastReq.nextAddrToRead += reqNumRegsMax                                  'Adressbereich erhöhen
-            g_lastReq.cntCharsToRead = END_HOLDREG - g_lastReq.nextAddrToRead           'Anzahl auf zu lesende Bytes veringern
+            g_lastReq.cntRegsToRead = END_HOLDREG - g_lastReq.nextAddrToRead           'Anzahl auf zu lesende Register veringern
 
             My.Forms.frmMain.Tm_PollDevice.Start()
             My.Forms.frmMain.Tm_PollDevice.Enabled = True
@@ -356,7 +356,7 @@ Partial Public Class JOY_MB_FC_DevDesc
 
             ' Input registers start at 511, apart from the holding range that starts at 255.
             g_lastReq.nextAddrToRead = START_INPUTREG
-            g_lastReq.cntCharsToRead = END_INPUTREG - g_lastReq.nextAddrToRead 'enum
+            g_lastReq.cntRegsToRead = END_INPUTREG - g_lastReq.nextAddrToRead 'enum
 
             g_lastReq.sendState = T_STATE.REQ_READ_INPUT_REGS
         End If
@@ -374,7 +374,7 @@ Partial Public Class JOY_MB_FC_DevDesc
             My.Forms.frmMain.g_ModBusDevDesc.AnalyzeResponse(g_lastReq.nextAddrToRead, reqNumRegsMax, T_REGISTER_ENUM.INPUTREGS, RegisterValue)
 
             g_lastReq.nextAddrToRead += reqNumRegsMax                                  'Adressbereich erhöhen
-            g_lastReq.cntCharsToRead = END_INPUTREG - g_lastReq.nextAddrToRead           'Anzahl auf zu lesende Bytes veringern
+            g_lastReq.cntRegsToRead = END_INPUTREG - g_lastReq.nextAddrToRead           'Anzahl auf zu lesende Register veringern
 
             My.Forms.frmMain.Tm_PollDevice.Start()
             My.Forms.frmMain.Tm_PollDevice.Enabled = True
@@ -406,7 +406,7 @@ Partial Public Class JOY_MB_FC_DevDesc
             ' Writing starts at 2. Registers 0 and 1 hold the firmware revision read by
             ' sio_readFirmwareRevision and are not written here.
             g_lastReq.nextAddrToWrite = START_CONFIGREG 'Enum des ersten Registers
-            g_lastReq.cntCharsToWrite = END_CONFIGREG - g_lastReq.nextAddrToWrite 'enum
+            g_lastReq.cntRegsToWrite = END_CONFIGREG - g_lastReq.nextAddrToWrite 'enum
 
             g_lastReq.sendState = T_STATE.REQ_WRITE_CONFIG_REGS
         End If
@@ -430,7 +430,7 @@ Partial Public Class JOY_MB_FC_DevDesc
             master.WriteMultipleRegisters(CByte(slaveId), CUShort(g_lastReq.nextAddrToWrite), RegisterValue)
             ' Advance by the block size, so the next timer tick writes the following block.
             g_lastReq.nextAddrToWrite += reqNumRegsMax
-            g_lastReq.cntCharsToWrite = END_CONFIGREG - g_lastReq.nextAddrToWrite
+            g_lastReq.cntRegsToWrite = END_CONFIGREG - g_lastReq.nextAddrToWrite
 
             My.Forms.frmMain.Tm_WriteValues.Start()
             My.Forms.frmMain.Tm_WriteValues.Enabled = True
@@ -459,7 +459,7 @@ Partial Public Class JOY_MB_FC_DevDesc
         If g_lastReq.sendState <> T_STATE.REQ_WRITE_HOLDING_REGS Then
 
             g_lastReq.nextAddrToWrite = START_HOLDREG
-            g_lastReq.cntCharsToWrite = END_HOLDREG - g_lastReq.nextAddrToWrite 'enum
+            g_lastReq.cntRegsToWrite = END_HOLDREG - g_lastReq.nextAddrToWrite 'enum
 
             g_lastReq.sendState = T_STATE.REQ_WRITE_HOLDING_REGS
         End If
@@ -484,7 +484,7 @@ Partial Public Class JOY_MB_FC_DevDesc
             ' Advance even when nothing was written, so the walk covers every address from
             ' START_HOLDREG up to END_HOLDREG.
             g_lastReq.nextAddrToWrite += reqNumRegsMax
-            g_lastReq.cntCharsToWrite = END_HOLDREG - g_lastReq.nextAddrToWrite
+            g_lastReq.cntRegsToWrite = END_HOLDREG - g_lastReq.nextAddrToWrite
 
             My.Forms.frmMain.Tm_WriteValues.Start()
             My.Forms.frmMain.Tm_WriteValues.Enabled = True

@@ -317,7 +317,7 @@ Imports System.ComponentModel
       g_cntrlTmPoll.errorCntr = 0
       g_cntrlTmPoll.repeated = 0
       g_cntrlTmPoll.flgPoll = False
-      g_lastReq.cntCharsToRead = 0
+      g_lastReq.cntRegsToRead = 0
       g_lastReq.nextAddrToRead = 0
       g_lastReq.sendState = T_STATE.REQ_IDLE
 
@@ -432,12 +432,12 @@ Imports System.ComponentModel
       frmMain.ProgressBar1.Value = (frmMain.ProgressBar1.Value + 5) Mod 100
 
       If g_crcErrorFlag = False Then
-         ' cntCharsToRead = 0 means the current register block is finished, so the next block is
+         ' cntRegsToRead = 0 means the current register block is finished, so the next block is
          ' started. A one-shot read runs config, then holding, then input, then stops. Polling
          ' loops holding, input, holding until stopped.
          Select Case state
             Case T_STATE.REQ_READ_CONFIG_REGS
-               If g_lastReq.cntCharsToRead = 0 Then
+               If g_lastReq.cntRegsToRead = 0 Then
                   sio_readHoldingRegs(Convert.ToInt32(uctlModBusParam1.nudDevAddress.Value))
 #If DEBUG Then
                   frmMain.txtNextAddressDebug.Text = CStr(g_lastReq.nextAddrToRead)
@@ -449,7 +449,7 @@ Imports System.ComponentModel
 #End If
                End If
             Case T_STATE.REQ_READ_HOLDING_REGS
-               If g_lastReq.cntCharsToRead = 0 Then
+               If g_lastReq.cntRegsToRead = 0 Then
                   sio_readInputRegister(Convert.ToInt32(uctlModBusParam1.nudDevAddress.Value))
 #If DEBUG Then
                   frmMain.txtNextAddressDebug.Text = CStr(g_lastReq.nextAddrToRead)
@@ -461,7 +461,7 @@ Imports System.ComponentModel
 #End If
                End If
             Case T_STATE.REQ_READ_INPUT_REGS
-               If g_lastReq.cntCharsToRead = 0 Then
+               If g_lastReq.cntRegsToRead = 0 Then
                   If g_cntrlTmPoll.flgPoll Then
 
                      sio_readHoldingRegs(Convert.ToInt32(uctlModBusParam1.nudDevAddress.Value))
@@ -517,7 +517,7 @@ Imports System.ComponentModel
       If (Not g_crcErrorFlag) Then
          Select Case state
             Case T_STATE.REQ_WRITE_CONFIG_REGS
-               If g_lastReq.cntCharsToWrite = 0 Then
+               If g_lastReq.cntRegsToWrite = 0 Then
                   ' StopWriteValues must run before the read-back starts. It sets sendState to
                   ' REQ_IDLE and re-enables the controls, so calling it afterwards would cut off
                   ' the read chain and unlock the UI while reading.
@@ -534,7 +534,7 @@ Imports System.ComponentModel
 
             Case T_STATE.REQ_WRITE_HOLDING_REGS
                ' A finished holding-register write is also followed by a full one-shot read-back.
-               If g_lastReq.cntCharsToWrite = 0 Then
+               If g_lastReq.cntRegsToWrite = 0 Then
                   StopWriteValues()
                   'Read back the values
                   StartReadDevice(False, 2000)

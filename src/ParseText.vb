@@ -4,15 +4,15 @@ Module ParseText
 
     Public g_s_UName As String
 
-    Public Sub TxtRead(ByVal userDates As String)
-        Dim sRegISTER As String
+    Public Sub TxtRead(ByVal userData As String)
+        Dim sRegister As String
         Dim userCd As Object
 
         Dim strFilePath As String = My.Application.Info.DirectoryPath
 
         '-------------------------------------
         'Namen und Passwort verschlüsseln
-        Call TxtCoding(userDates)
+        Call TxtCoding(userData)
         '-------------------------------------
 
         If My.Computer.FileSystem.FileExists(strFilePath + "\data\user.dat") Then
@@ -24,8 +24,8 @@ Module ParseText
             Do While objReader.EndOfStream <> True
                 s_TxtRead = objReader.ReadLine()
                 '-------------------------
-                sRegISTER = Left(s_TxtRead, Len(s_TxtRead) - 2)
-                If s_OutCd = sRegISTER Then
+                sRegister = Left(s_TxtRead, Len(s_TxtRead) - 2)
+                If s_OutCd = sRegister Then
                     '--------------------------------------------
                     'Kennwort - Berechtigungstufe
                     Call TxtCoding(s_TxtRead)
@@ -58,7 +58,7 @@ Module ParseText
 
     End Sub
 
-    Public Sub TxtWrite(ByVal s_Udates As String)
+    Public Sub TxtWrite(ByVal s_UData As String)
         Dim strFilePath As String = My.Application.Info.DirectoryPath
 
         If Not (My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath + "\data\user.dat")) Then
@@ -67,7 +67,7 @@ Module ParseText
 
         '-------------------------------------
         'Namen und Passwort verschlüsseln
-        Call TxtCoding(s_Udates)
+        Call TxtCoding(s_UData)
         '-------------------------------------
 
         Dim objWriter As IO.StreamWriter
@@ -116,19 +116,19 @@ Module ParseText
     Public Sub TxtCoding(ByVal s_InCd As String)
         Dim s_Key As String
         Dim byt_In As Byte
-        Dim I, ltarDi, J, ltarSR As Integer
+        Dim I, keyLength, J, inLength As Integer
 
         s_OutCd = ""
 
         'Kodierkey Dornevia
         s_Key = "Dornevia"
-        ltarDi = Len(s_Key)
-        ltarSR = Len(s_InCd)
+        keyLength = Len(s_Key)
+        inLength = Len(s_InCd)
 
 
         J = 1
-        For I = 1 To ltarSR
-            If J > ltarDi Then
+        For I = 1 To inLength
+            If J > keyLength Then
                 J = 1
             End If
             byt_In = Asc(Mid(s_InCd, I, 1)) Xor Asc(Mid(s_Key, J, 1))

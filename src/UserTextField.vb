@@ -4,7 +4,7 @@ Public Class UserTextField
     Private count As Integer  '配列宣言　基本サイズ
     Private mStringArray(count) As String
     '配列Index 読み込み用
-    Default Public Property d(ByVal i As Integer) As String
+    Default Public Property Item(ByVal i As Integer) As String
         Set(ByVal Value As String)
             ' An index outside 0 to count throws here.
             mStringArray(i) = Value

@@ -76,7 +76,7 @@ Module base
     ''' </summary>
     Public Sub InitMBVariables()
         ' Initialize Modbus specific variables
-        g_lastReq.cntCharsToRead = 0
+        g_lastReq.cntRegsToRead = 0
         g_lastReq.nextAddrToRead = 0
         g_lastReq.sendState = T_STATE.REQ_IDLE
 
@@ -100,9 +100,9 @@ Module base
     Public Structure LAST_MSG
         Public sendState As T_STATE
         Public nextAddrToRead As Integer
-        Public cntCharsToRead As Integer
+        Public cntRegsToRead As Integer
         Public nextAddrToWrite As Integer
-        Public cntCharsToWrite As Integer
+        Public cntRegsToWrite As Integer
     End Structure
 
     ''' <summary>

@@ -15,7 +15,7 @@ Partial Public Class frmMain
     Public Sub New()
         InitializeComponent()
         AddHandler tsiLoadParameter.Click, AddressOf ParameterLadenToolStripMenuItem_Click
-        AddHandler tsiSaveParameter.Click, AddressOf ParameterSpeichermToolStripMenuItem_Click
+        AddHandler tsiSaveParameter.Click, AddressOf ParameterSpeichernToolStripMenuItem_Click
         AddHandler tsiHelp.Click, AddressOf HilfeToolStripMenuItem_Click
     End Sub
 
@@ -269,7 +269,7 @@ Partial Public Class frmMain
 
             ' Only the 3DI descriptor is given the language here, after its controls have been
             ' added.
-            g_3DIDevDesc.GetWorkingLanguage(g_intLanguageLCID)
+            g_3DIDevDesc.SetWorkingLanguage(g_intLanguageLCID)
 
             ' Draw TreeView
             tvTopics.Visible = True
@@ -541,7 +541,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ParameterSpeichermToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ParameterSpeichernToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim dlg As New SaveFileDialog
         dlg.Title = utfMenuTextFilter(1)
         dlg.Filter = utfMenuTextType(0)

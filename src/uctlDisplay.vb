@@ -224,12 +224,12 @@ Public Class uctlDisplay
     ''' so yields False.
     ''' </summary>
     Public Function CheckValueFromCtrl(ByVal ctrl As System.Windows.Forms.Control) As Boolean
-        Dim ctrlValues As String = Nothing
+        Dim ctrlType As String = Nothing
 
-        ctrlValues = TypeName(ctrl)
+        ctrlType = TypeName(ctrl)
 
         Try
-            Select Case ctrlValues
+            Select Case ctrlType
                 Case "NumericUpDown"
                     Dim nud As NumericUpDown = ctrl
                     Select Case ctrl.Name

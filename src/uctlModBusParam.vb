@@ -18,7 +18,7 @@ Partial Public Class uctlModBusParam
     Sub New()
         InitializeComponent()
 
-        AddHandler cbOpenComPort.SelectedIndexChanged, AddressOf cbOpenComPort_SelectedIndexChanged_1
+        AddHandler cbOpenComPort.SelectedIndexChanged, AddressOf cbOpenComPort_SelectedIndexChanged
     End Sub
     Private Sub cbParity_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbParity.SelectedIndexChanged
         Select Case cbParity.SelectedIndex
@@ -51,7 +51,7 @@ Partial Public Class uctlModBusParam
     ''' shows the buttons and keeps the settings; index 0 ("close") closes it. A port that cannot
     ''' be opened gives a message and leaves the combo on "close".
     ''' </summary>
-    Private Sub cbOpenComPort_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbOpenComPort_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If cbOpenComPort.SelectedIndex = 1 Then
             Try
                 frmMain.SerialPort1.Open()
@@ -61,9 +61,9 @@ Partial Public Class uctlModBusParam
                 Else
                     MsgBox("Could not open COM port!" & vbCrLf & ex.Message)
                 End If
-                RemoveHandler cbOpenComPort.SelectedIndexChanged, AddressOf cbOpenComPort_SelectedIndexChanged_1
+                RemoveHandler cbOpenComPort.SelectedIndexChanged, AddressOf cbOpenComPort_SelectedIndexChanged
                 cbOpenComPort.SelectedIndex = 0
-                AddHandler cbOpenComPort.SelectedIndexChanged, AddressOf cbOpenComPort_SelectedIndexChanged_1
+                AddHandler cbOpenComPort.SelectedIndexChanged, AddressOf cbOpenComPort_SelectedIndexChanged
                 Return
             End Try
             lblComStatus.Text = frmMain.utfComStatus(0)

@@ -54,11 +54,11 @@ Public Class uctlTimeChannel
 
         ' TypeName gives the runtime class name, so a control of a derived class matches none of
         ' the cases and returns True without writing.
-        Dim CtrlName As String = Nothing
-        CtrlName = TypeName(ctrl)
+        Dim CtrlType As String = Nothing
+        CtrlType = TypeName(ctrl)
 
         Try
-            Select Case CtrlName
+            Select Case CtrlType
 
                 Case "Label"
 
@@ -160,7 +160,7 @@ Public Class uctlTimeChannel
         Catch
 
             MsgBox(ctrl.Name)
-            Select Case CtrlName
+            Select Case CtrlType
 
                 Case "NumericUpDown"
                     DirectCast(ctrl, NumericUpDown).Value = 0
@@ -187,10 +187,10 @@ Public Class uctlTimeChannel
     ''' </summary>
     Public Function ReadValueFromCtrl(ByVal ctrl As Control) As UInt16
 
-        Dim CtrlName As String = Nothing
-        CtrlName = TypeName(ctrl)
+        Dim CtrlType As String = Nothing
+        CtrlType = TypeName(ctrl)
         Try
-            Select Case CtrlName
+            Select Case CtrlType
 
                 Case "NumericUpDown"
 
