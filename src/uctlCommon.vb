@@ -20,18 +20,15 @@ Partial Public Class uctlCommon
 
 
     Public Function WriteValueToCtrl(ByVal ctrl As Control, ByVal value As UInt16) As Boolean
-        Dim type As String = Nothing
-
-        type = TypeName(ctrl)
+        Dim type As String = TypeName(ctrl)
 
         Try
             Select Case type
                 Case "NumericUpDown"
-                    Dim ud As NumericUpDown
-                    ud = DirectCast(ctrl, NumericUpDown)
+                    Dim ud As NumericUpDown = DirectCast(ctrl, NumericUpDown)
                     Select Case ctrl.Name
                         Case "nudLocation"
-                            ud.Value = CType(value, Integer) ' Konvertierung: UInt16 nach Integer
+                            ud.Value = value
                         Case "nudInternalSensorOffset"
                             ' The register holds signed tenths. &H7FFF marks a sensor fault and is
                             ' shown as 999.9, which ReadValueFromCtrl turns back into &H7FFF. The
@@ -63,8 +60,7 @@ Partial Public Class uctlCommon
                             End If
                     End Select
                 Case "Label"
-                    Dim lbl As Label
-                    lbl = DirectCast(ctrl, Label)
+                    Dim lbl As Label = DirectCast(ctrl, Label)
 
                     Select Case ctrl.Name
                         Case "lblTemperatureInternValue"
@@ -104,8 +100,7 @@ Partial Public Class uctlCommon
                     End Select
 
                 Case "TextBox"
-                    Dim tb As TextBox
-                    tb = DirectCast(ctrl, TextBox)
+                    Dim tb As TextBox = DirectCast(ctrl, TextBox)
                     Select Case ctrl.Name
                         Case "tbUnitCode"
                             ' The unit-code register is only kept here. Its text is built when
@@ -121,8 +116,7 @@ Partial Public Class uctlCommon
                     End Select
 
                 Case "ComboBox"
-                    Dim cb As ComboBox
-                    cb = DirectCast(ctrl, ComboBox)
+                    Dim cb As ComboBox = DirectCast(ctrl, ComboBox)
                     Select Case ctrl.Name
                         Case "cbFormatHour"
                             cb.SelectedIndex = calculateFormatHourIndex(value)
@@ -186,8 +180,7 @@ Partial Public Class uctlCommon
                             End If
                     End Select
                 Case "CheckBox"
-                    Dim chk As CheckBox
-                    chk = DirectCast(ctrl, CheckBox)
+                    Dim chk As CheckBox = DirectCast(ctrl, CheckBox)
                     If value = 0 Then
                         chk.Checked = False
                     Else
@@ -214,15 +207,12 @@ Partial Public Class uctlCommon
     End Function
 
     Public Function ReadValueFromCtrl(ByVal ctrl As Control) As Integer
-        Dim type As String = Nothing
-
-        type = TypeName(ctrl)
+        Dim type As String = TypeName(ctrl)
 
         Try
             Select Case type
                 Case "NumericUpDown"
-                    Dim ud As NumericUpDown
-                    ud = DirectCast(ctrl, NumericUpDown)
+                    Dim ud As NumericUpDown = DirectCast(ctrl, NumericUpDown)
                     Select Case ctrl.Name
                         Case "nudLocation"
                             ' nudLocation is limited to 0..65535 in the designer, so it fits
@@ -247,12 +237,8 @@ Partial Public Class uctlCommon
                             ' zu berücksichtigen
                             Return (ud.Value * 10)
                     End Select
-                Case "TextBox"
-                    Dim tb As TextBox
-                    tb = DirectCast(ctrl, TextBox)
                 Case "ComboBox"
-                    Dim cb As ComboBox
-                    cb = DirectCast(ctrl, ComboBox)
+                    Dim cb As ComboBox = DirectCast(ctrl, ComboBox)
                     Select Case ctrl.Name
 
                         Case "cbFormatHour"
@@ -279,8 +265,7 @@ Partial Public Class uctlCommon
                             Return CUShort(cb.SelectedIndex)
                     End Select
                 Case "CheckBox"
-                    Dim chk As CheckBox
-                    chk = DirectCast(ctrl, CheckBox)
+                    Dim chk As CheckBox = DirectCast(ctrl, CheckBox)
                     Return -chk.Checked And 1
 
             End Select
@@ -293,15 +278,11 @@ Partial Public Class uctlCommon
     End Function
 
     Public Function CheckValueFromCtrl(ByVal ctrl As Control) As Boolean
-        Dim type As String = Nothing
-
-        type = TypeName(ctrl)
+        Dim type As String = TypeName(ctrl)
 
         Try
             Select Case type
                 Case "ComboBox"
-                    Dim cb As ComboBox
-                    cb = DirectCast(ctrl, ComboBox)
                     Select Case ctrl.Name
                         Case "cbDeviceState"
                             ' Only the four holding-register combos track user edits. Every other

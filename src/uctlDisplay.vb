@@ -24,9 +24,7 @@ Public Class uctlDisplay
     ''' control in the designer moves it to the Case Else branch.
     ''' </summary>
     Public Function WriteValueToCtrl(ByVal ctrl As System.Windows.Forms.Control, ByVal value As UInt16) As Boolean
-        Dim ctrlType As String = Nothing
-
-        ctrlType = TypeName(ctrl)
+        Dim ctrlType As String = TypeName(ctrl)
 
         Try
 
@@ -152,10 +150,8 @@ Public Class uctlDisplay
     ''' exceptions.
     ''' </summary>
     Public Function ReadValueFromCtrl(ByVal ctrl As System.Windows.Forms.Control) As Integer
-        Dim ctrlType As String = Nothing
+        Dim ctrlType As String = TypeName(ctrl)
         Dim datNow As DateTime
-
-        ctrlType = TypeName(ctrl)
 
         ' Every call, for any control, first overwrites the date and time fields with the PC's
         ' local clock and marks them as changed. Reading those fields therefore always returns the
@@ -185,15 +181,10 @@ Public Class uctlDisplay
                         Case "nudDay" : Return Convert.ToUInt16(nud.Value)
                         Case "nudMonth" : Return Convert.ToUInt16(nud.Value)
                         ' This is the inverse of the write, e.g. 2016 is returned as 16.
-                        Case "nudYear" : Return Convert.ToUInt16(CType(nud.Value - 2000, Decimal))
+                        Case "nudYear" : Return Convert.ToUInt16(nud.Value - 2000)
                         ' This is the inverse of the write in tenths, e.g. 21.5 is returned as
                         ' 215.
-                        Case Else : Return Convert.ToInt32(CType(nud.Value * 10, Decimal))
-                    End Select
-                Case "TextBox"
-                    Dim tbx As TextBox = ctrl
-                    Select Case ctrl.Name
-                        Case Else
+                        Case Else : Return Convert.ToInt32(nud.Value * 10)
                     End Select
                 Case "ComboBox"
                     Dim cbx As ComboBox = ctrl
@@ -224,14 +215,11 @@ Public Class uctlDisplay
     ''' so yields False.
     ''' </summary>
     Public Function CheckValueFromCtrl(ByVal ctrl As System.Windows.Forms.Control) As Boolean
-        Dim ctrlType As String = Nothing
-
-        ctrlType = TypeName(ctrl)
+        Dim ctrlType As String = TypeName(ctrl)
 
         Try
             Select Case ctrlType
                 Case "NumericUpDown"
-                    Dim nud As NumericUpDown = ctrl
                     Select Case ctrl.Name
                         Case "nudHour" : Return True
                         Case "nudMinute" : Return True
@@ -241,7 +229,6 @@ Public Class uctlDisplay
                     End Select
 
                 Case "ComboBox"
-                    Dim cbx As ComboBox = ctrl
                     Select Case ctrl.Name
                         Case "cbxAlarm"
                             If Alarm_ValueChanged = True Then Return True

@@ -18,29 +18,14 @@ Public Class uctlKey
 
     Public Function WriteValueToCtrl(ByVal ctrl As Windows.Forms.Control, ByVal value As UShort) As Boolean
 
-        Dim CtrlType As String = Nothing
-
-        CtrlType = TypeName(ctrl)
+        Dim CtrlType As String = TypeName(ctrl)
         Try
             Select Case CtrlType
 
-                Case "NumericUpDown"
-                    Dim nud As Windows.Forms.NumericUpDown = CType(ctrl, Windows.Forms.NumericUpDown)
-                    Dim strTmpNumBoxName As String = ctrl.Name.ToString
-
-                Case "Label"
-                    Dim lbl As Windows.Forms.Label = CType(ctrl, Windows.Forms.Label)
-                    Dim strTmpLabelName As String = ctrl.Name.ToString
-
-                Case "TextBox"
-                    Dim txt As Windows.Forms.TextBox = CType(ctrl, Windows.Forms.TextBox)
-                    Dim strTmpBoxName As String = ctrl.Name.ToString
-
                 Case "ComboBox"
                     Dim cbo As Windows.Forms.ComboBox = CType(ctrl, Windows.Forms.ComboBox)
-                    Dim strTmpBoxName As String = ctrl.Name.ToString
 
-                    Select Case strTmpBoxName
+                    Select Case ctrl.Name
 
                         Case "cbKeyCenterCenter"
                             cbo.SelectedIndex = calculateKeySpecialFunctionIndex(value)
@@ -71,10 +56,6 @@ Public Class uctlKey
                             End If
                     End Select
 
-                Case "CheckBox"
-
-                    Dim CtrlCheckBox As Windows.Forms.CheckBox = CType(ctrl, Windows.Forms.CheckBox)
-
             End Select
         Catch
             ' On any failure the control is reset to a neutral value and False is returned, so the
@@ -104,26 +85,15 @@ Public Class uctlKey
 
     Public Function ReadValueFromCtrl(ByVal ctrl As Windows.Forms.Control) As Integer
 
-        Dim CtrlType As String = Nothing
-
-        CtrlType = TypeName(ctrl)
+        Dim CtrlType As String = TypeName(ctrl)
         Try
             Select Case CtrlType
 
-                Case "NumericUpDown"
-
-                    Dim nud As Windows.Forms.NumericUpDown = CType(ctrl, Windows.Forms.NumericUpDown)
-                    Dim strTmpNumBoxName As String = ctrl.Name.ToString
-
-                Case "TextBox"
-
-                    Dim txt As Windows.Forms.TextBox = CType(ctrl, Windows.Forms.TextBox)
                 Case "ComboBox"
 
                     Dim cbo As Windows.Forms.ComboBox = CType(ctrl, Windows.Forms.ComboBox)
-                    Dim strTmpBoxName As String = ctrl.Name.ToString
 
-                    Select Case strTmpBoxName
+                    Select Case ctrl.Name
 
                         Case "cbKeyCenterCenter"
                             ' With no selection the -1 result cannot convert to UShort. The Catch
@@ -149,16 +119,13 @@ Public Class uctlKey
     ''' </summary>
     Public Function CheckValueFromCtrl(ByVal ctrl As Windows.Forms.Control) As Boolean
 
-        Dim CtrlType As String = Nothing
-
-        CtrlType = TypeName(ctrl)
+        Dim CtrlType As String = TypeName(ctrl)
 
         Try
             Select Case CtrlType
 
                 Case "ComboBox"
-                    Dim cbo As Windows.Forms.ComboBox = CType(ctrl, Windows.Forms.ComboBox)
-                    Select Case ctrl.Name.ToString
+                    Select Case ctrl.Name
 
                         Case "cbLockKeys"
                             If LockKeys_ValueChanged Then

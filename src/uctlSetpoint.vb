@@ -12,8 +12,7 @@ Public Class uctlSetpoint
     Public SwitchToFahrenheit As Boolean = False
     Public SwitchToCelsius As Boolean = True
     Public Function WriteValueToCtrl(ByVal ctrl As Control, ByVal value As UInt16) As Boolean
-        Dim strCtrlType As String = Nothing
-        strCtrlType = TypeName(ctrl)
+        Dim strCtrlType As String = TypeName(ctrl)
         Try
             Select Case strCtrlType
                 Case "NumericUpDown"
@@ -93,8 +92,7 @@ Public Class uctlSetpoint
         Return True
     End Function
     Public Function ReadValueFromCtrl(ByVal ctrl As Control) As Integer
-        Dim strCtrlType As String = Nothing
-        strCtrlType = TypeName(ctrl)
+        Dim strCtrlType As String = TypeName(ctrl)
         Try
             Select Case strCtrlType
                 Case "NumericUpDown"
@@ -138,8 +136,7 @@ Public Class uctlSetpoint
     End Function
 
     Public Function CheckValueFromCtrl(ByVal ctrl As Control) As Boolean
-        Dim strCtrlType As String = Nothing
-        strCtrlType = TypeName(ctrl)
+        Dim strCtrlType As String = TypeName(ctrl)
         Try
             If strCtrlType = "NumericUpDown" Then
                 With CType(ctrl, NumericUpDown)

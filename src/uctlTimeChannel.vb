@@ -54,19 +54,13 @@ Public Class uctlTimeChannel
 
         ' TypeName gives the runtime class name, so a control of a derived class matches none of
         ' the cases and returns True without writing.
-        Dim CtrlType As String = Nothing
-        CtrlType = TypeName(ctrl)
+        Dim CtrlType As String = TypeName(ctrl)
 
         Try
             Select Case CtrlType
 
-                Case "Label"
-
-                    Dim lblTmp = DirectCast(ctrl, Label)
-
                 Case "TextBox"
 
-                    Dim txtTmp = DirectCast(ctrl, TextBox)
                     ' The hidden text boxes stand for registers that have no visible control of
                     ' their own. Dispatch is by control Name, so a renamed control matches no case
                     ' and returns True without writing anything.
@@ -111,22 +105,22 @@ Public Class uctlTimeChannel
                             ' Hour and minute are copied unscaled. An hour above 23 or a minute
                             ' above 45 throws into the Catch. A minute such as 10 is accepted,
                             ' because the 15 step only applies to the spin buttons.
-                            ndTmp.Value = CType(value, Decimal)
+                            ndTmp.Value = value
                         Case "nudStartHourPeriod2"
-                            ndTmp.Value = CType(value, Decimal)
+                            ndTmp.Value = value
                         Case "nudStartHourPeriod3"
-                            ndTmp.Value = CType(value, Decimal)
+                            ndTmp.Value = value
                         Case "nudStartHourPeriod4"
-                            ndTmp.Value = CType(value, Decimal)
+                            ndTmp.Value = value
 
                         Case "nudStartMinutePeriod1"
-                            ndTmp.Value = CType(value, Decimal)
+                            ndTmp.Value = value
                         Case "nudStartMinutePeriod2"
-                            ndTmp.Value = CType(value, Decimal)
+                            ndTmp.Value = value
                         Case "nudStartMinutePeriod3"
-                            ndTmp.Value = CType(value, Decimal)
+                            ndTmp.Value = value
                         Case "nudStartMinutePeriod4"
-                            ndTmp.Value = CType(value, Decimal)
+                            ndTmp.Value = value
                             'Setpont
                         Case "nudSetPointPeriod1"
                             ' Inverse of the read path: register 215 → 21.5. A value outside the
@@ -152,7 +146,7 @@ Public Class uctlTimeChannel
                         cbxTmp.SelectedIndex = 0
                         MsgBox("ComboBox TimeChannel IN")
                     Else
-                        cbxTmp.SelectedIndex = CType(value, Integer)
+                        cbxTmp.SelectedIndex = value
                     End If
 
             End Select
@@ -187,8 +181,7 @@ Public Class uctlTimeChannel
     ''' </summary>
     Public Function ReadValueFromCtrl(ByVal ctrl As Control) As UInt16
 
-        Dim CtrlType As String = Nothing
-        CtrlType = TypeName(ctrl)
+        Dim CtrlType As String = TypeName(ctrl)
         Try
             Select Case CtrlType
 
@@ -220,13 +213,13 @@ Public Class uctlTimeChannel
                             ' The register holds signed tenths of a degree, so 21.5 → 215. CShort
                             ' rounds the product to a whole number. No unit conversion happens
                             ' here, so in Fahrenheit mode the register receives Fahrenheit tenths.
-                            Return Wandeln.ConvertShortToUShort(CShort(ndTmp.Value * CType(10, Decimal)))
+                            Return Wandeln.ConvertShortToUShort(CShort(ndTmp.Value * 10))
                         Case "nudSetPointPeriod2"
-                            Return Wandeln.ConvertShortToUShort(CShort(ndTmp.Value * CType(10, Decimal)))
+                            Return Wandeln.ConvertShortToUShort(CShort(ndTmp.Value * 10))
                         Case "nudSetPointPeriod3"
-                            Return Wandeln.ConvertShortToUShort(CShort(ndTmp.Value * CType(10, Decimal)))
+                            Return Wandeln.ConvertShortToUShort(CShort(ndTmp.Value * 10))
                         Case "nudSetPointPeriod4"
-                            Return Wandeln.ConvertShortToUShort(CShort(ndTmp.Value * CType(10, Decimal)))
+                            Return Wandeln.ConvertShortToUShort(CShort(ndTmp.Value * 10))
                         Case Else
                             ' Any other NumericUpDown is scaled by ten. A negative value cannot
                             ' convert to UInt16, so it throws and ends as 0.
@@ -236,7 +229,6 @@ Public Class uctlTimeChannel
 
                 Case "TextBox"
 
-                    Dim txtTmp = DirectCast(ctrl, TextBox)
                     Select Case ctrl.Name
 
                         Case "txtTimeChannelText"
@@ -245,30 +237,30 @@ Public Class uctlTimeChannel
                             Return Me.calculateWeekDayMask()
                         Case "txtEcoModePeriod1"
                             If Me.cbxEcoModePeriod1.Checked Then
-                                Return CType(1, UInt16)
+                                Return 1
                             Else
-                                Return CType(0, UInt16)
+                                Return 0
                             End If
 
                         Case "txtEcoModePeriod2"
                             If Me.cbxEcoModePeriod2.Checked Then
-                                Return CType(1, UInt16)
+                                Return 1
                             Else
-                                Return CType(0, UInt16)
+                                Return 0
                             End If
 
                         Case "txtEcoModePeriod3"
                             If Me.cbxEcoModePeriod3.Checked Then
-                                Return CType(1, UInt16)
+                                Return 1
                             Else
-                                Return CType(0, UInt16)
+                                Return 0
                             End If
 
                         Case "txtEcoModePeriod4"
                             If Me.cbxEcoModePeriod4.Checked Then
-                                Return CType(1, UInt16)
+                                Return 1
                             Else
-                                Return CType(0, UInt16)
+                                Return 0
                             End If
 
                     End Select
@@ -276,8 +268,7 @@ Public Class uctlTimeChannel
                 Case "ComboBox"
 
                     Dim cbxTmp = DirectCast(ctrl, ComboBox)
-                    Dim tst As String = ctrl.Name
-                    Select Case tst
+                    Select Case ctrl.Name
 
                         Case Else
                             ' SelectedIndex is -1 when nothing is selected. That case shows a
