@@ -1,5 +1,4 @@
 Partial Public Class JOY_MB_FC_DevDesc
-    Implements IDevDesc
 
     ''' <summary>
     ''' Spreads one block of configuration registers over the settings screens. rcvBuf(0) holds the

@@ -1,9 +1,4 @@
-Imports Modbus
-Imports System.IO.Ports
-Imports System.Runtime.Serialization.Formatters.Binary
-Imports System.Xml.Serialization
 Partial Public Class JOY_MB_FC_DevDesc
-    Implements IDevDesc
 
 #Region "Membervariables"
 
@@ -23,50 +18,35 @@ Partial Public Class JOY_MB_FC_DevDesc
             Select Case i
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_SETPOINT_BASE
                     uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.nudSetPointBaseInput, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_SETPOINT_OFFSET
                     uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.nudSetPointOffsetInput, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_OCCUPANCY
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbOccupancyInput, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DEWPOINT
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbDewpointInput, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_WINDOW
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbEnergyHoldOffInput, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_CHANGEOVER
                     uctlController1.WriteValueToCtrl(uctlController1.cbChangeOverInput, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DEVICE_STATE
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.cbDeviceState, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_KEYLOCK
                     uctlKey1.WriteValueToCtrl(uctlKey1.cbLockKeys, rcvBuf(i - startAddress))
-                    Exit Select
 
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_ALARM
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.cbxAlarm, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_TIME_HOUR
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.nudHour, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_TIME_MINUTE
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.nudMinute, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DATE_DAY
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.nudDay, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DATE_MONTH
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.nudMonth, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DATE_YEAR
                     uctlDisplay1.WriteValueToCtrl(uctlDisplay1.nudYear, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_HEAT_COOL
                     uctlController1.WriteValueToCtrl(uctlController1.cbControllerModeInput, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_FANCOIL
                     ' Three-stage fan coils and the 6WV variants show the fan stage in a combo
                     ' box. All other subdevices use the numeric EC fan control instead.
@@ -75,19 +55,16 @@ Partial Public Class JOY_MB_FC_DevDesc
                     Else
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.nudFanStageInputEC, rcvBuf(i - startAddress))
                     End If
-                    Exit Select
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_HEAT_OUTPUT
                     ' This output register is shown only for the 3AO subdevices. For any other
                     ' subdevice the received value is read and then dropped.
                     If g_subdevice = T_SUBDEVICE.JOY_3AO Or g_subdevice = T_SUBDEVICE.HC_3AO_6WV Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudDefaultHeatOutput, rcvBuf(i - startAddress))
                     End If
-                    Exit Select
                 Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_COOL_OUTPUT
                     If g_subdevice = T_SUBDEVICE.JOY_3AO Or g_subdevice = T_SUBDEVICE.HC_3AO_6WV Then
                         uctlController1.WriteValueToCtrl(uctlController1.nudDefaultCoolOutput, rcvBuf(i - startAddress))
                     End If
-                    Exit Select
 
             End Select
         Next
@@ -104,54 +81,41 @@ Partial Public Class JOY_MB_FC_DevDesc
                     ' both pages show the same reading.
                     uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.lblSetPointHeatValue, rcvBuf(i - startAddress))
                     uctlController1.WriteValueToCtrl(uctlController1.lblSetpointHeatValue, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_INPUTREG.MB_IR_REGOS_SETPOINT_COOL
                     uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.lblSetPointCoolValue, rcvBuf(i - startAddress))
                     uctlController1.WriteValueToCtrl(uctlController1.lblSetpointCoolValue, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_INPUTREG.MB_IR_REGOS_SETPOINT_OFFSET
                     uctlSetpoint1.WriteValueToCtrl(uctlSetpoint1.lblSetPointOffsetValue, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_INPUTREG.MB_IR_REGOS_SENSOR_INTERN
                     ' The internal temperature is written to two pages for the same reason. The
                     ' external one below is handled the same way.
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.lblTemperatureInternValue, rcvBuf(i - startAddress))
                     uctlController1.WriteValueToCtrl(uctlController1.lblActualValueIntern, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_INPUTREG.MB_IR_REGOS_SENSOR_EXTERN
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.lblTemperatureExternValue, rcvBuf(i - startAddress))
                     uctlController1.WriteValueToCtrl(uctlController1.lblActualValueExtern, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_INPUTREG.MB_IR_REGOS_OUTPUT_HEATING
                     uctlController1.WriteValueToCtrl(uctlController1.lblControllerHeatValue, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_INPUTREG.MB_IR_REGOS_OUTPUT_COOLING
                     uctlController1.WriteValueToCtrl(uctlController1.lblControllerCoolValue, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_INPUTREG.MB_IR_REGOS_OUTPUT_FANCOIL
                     ' For the 6WV subdevices this register is shown as the 6-way valve output on
                     ' the controller page. For all other subdevices it is shown as the fan stage.
-                    If T_SUBDEVICE.HC_6WV = g_subdevice Or g_subdevice = T_SUBDEVICE.HC_3AO_6WV Or g_subdevice = T_SUBDEVICE.HC_3AO_6WV Then
+                    If T_SUBDEVICE.HC_6WV = g_subdevice Or g_subdevice = T_SUBDEVICE.HC_3AO_6WV Then
                         uctlController1.WriteValueToCtrl(uctlController1.lbl6WvOutputValue, rcvBuf(i - startAddress))
                     Else
                         uctlFanCoil1.WriteValueToCtrl(uctlFanCoil1.lblFanStageValue, rcvBuf(i - startAddress))
                     End If
-                    Exit Select
                 Case T_ADDRESS_INPUTREG.MB_IR_REGOS_INPUT_POTENTIAL_FREE
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.lblInput1Value, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_INPUTREG.MB_IR_REGOS_INPUT_230V
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.lbl230VInputValue, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_INPUTREG.MB_IR_REGOS_OCCUPANCY
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.lblOccupancyValue, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_INPUTREG.MB_IR_REGOS_DEWPOINT
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.lblDewPointValue, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_INPUTREG.MB_IR_REGOS_WINDOW
                     uctlCommon1.WriteValueToCtrl(uctlCommon1.lblWindowContactValue, rcvBuf(i - startAddress))
-                    Exit Select
                 Case T_ADDRESS_INPUTREG.MB_IR_REGOS_CTR_Y
                     ' This register is shown only from firmware 1.1.x on. For lower versions the
                     ' received value is ignored and the label is left unchanged. The controller
@@ -159,12 +123,10 @@ Partial Public Class JOY_MB_FC_DevDesc
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.lblActuatingValue, rcvBuf(i - startAddress))
                     End If
-                    Exit Select
                 Case T_ADDRESS_INPUTREG.MB_IR_REGOS_CTR_STATE
                     If g_swVersion >= T_SW_VERSIONS.VERSION_1_1_x Then
                         uctlController1.WriteValueToCtrl(uctlController1.lblControllerModeValue, rcvBuf(i - startAddress))
                     End If
-                    Exit Select
             End Select
         Next
     End Sub

@@ -1,5 +1,4 @@
 Partial Class JOY_MB_FC_DevDesc
-    Implements IDevDesc
 
 #Region "Constants FC_OS V1.4.xx"
 

@@ -1,5 +1,4 @@
 Partial Public Class JOY_MB_FC_DevDesc
-    Implements IDevDesc
 
 #Region "Check Register on Control"
     ''' <summary>
@@ -135,49 +134,49 @@ Partial Public Class JOY_MB_FC_DevDesc
             ' The slot index is the address minus startAddress, e.g. 257 read from 255 lands in
             ' slot 2. Addresses without a case keep 0.
             Select Case i
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_SETPOINT_BASE '255 'static final int MB_HR_REGOS_SETPOINT_BASE = 255;            // Setpoint (as temp * 255)
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_SETPOINT_BASE '255, setpoint
                     RegisterValue(i - startAddress) = uctlSetpoint1.ReadValueFromCtrl(uctlSetpoint1.nudSetPointBaseInput)
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_SETPOINT_OFFSET '256 '' static final int MB_HR_REGOS_SETPOINT_OFFSET = 256;            // setpoint offset (-20 to +20 * 255), total between min and max heating or cooling (0 to 51,000 as temp * 255
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_SETPOINT_OFFSET '256, setpoint offset, total between min and max heating or cooling
                     RegisterValue(i - startAddress) = uctlSetpoint1.ReadValueFromCtrl(uctlSetpoint1.nudSetPointOffsetInput)
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_OCCUPANCY '257 ' static final int MB_HR_REGOS_OCCUPANCY = 257;
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_OCCUPANCY '257
                     RegisterValue(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbOccupancyInput)
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DEWPOINT '258 'static final int MB_HR_REGOS_DEWPOINT = 258;
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DEWPOINT '258
                     RegisterValue(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbDewpointInput)
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_WINDOW '259 static final int MB_HR_REGOS_WINDOW = 259;
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_WINDOW '259
                     RegisterValue(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbEnergyHoldOffInput)
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_CHANGEOVER '260 'static final int MB_HR_REGOS_CHANGEOVER = 260;
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_CHANGEOVER '260
                     RegisterValue(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbChangeOverInput)
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DEVICE_STATE '261 'static final int MB_HR_REGOS_DEVICE_STATE = 261;
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DEVICE_STATE '261
                     RegisterValue(i - startAddress) = uctlCommon1.ReadValueFromCtrl(uctlCommon1.cbDeviceState)
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_KEYLOCK '262 'static final int MB_HR_REGOS_KEYLOCK = 262;
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_KEYLOCK '262
                     RegisterValue(i - startAddress) = uctlKey1.ReadValueFromCtrl(uctlKey1.cbLockKeys)
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_ALARM '263
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_ALARM '263
                     RegisterValue(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.cbxAlarm)
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_TIME_HOUR '264
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_TIME_HOUR '264
                     RegisterValue(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudHour)
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_TIME_MINUTE '265
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_TIME_MINUTE '265
                     RegisterValue(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudMinute)
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DATE_DAY '266
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DATE_DAY '266
                     RegisterValue(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudDay)
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DATE_MONTH '267
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DATE_MONTH '267
                     RegisterValue(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudMonth)
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DATE_YEAR '268
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_DATE_YEAR '268
                     RegisterValue(i - startAddress) = uctlDisplay1.ReadValueFromCtrl(uctlDisplay1.nudYear)
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_HEAT_COOL '269 'static final int MB_HR_REGOS_HEAT_COOL = 269;
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_HEAT_COOL '269
                     RegisterValue(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.cbControllerModeInput)
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_FANCOIL
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_FANCOIL
                     If (g_subdevice = T_SUBDEVICE.THREE_STAGES_FANCOIL) Or (g_subdevice = T_SUBDEVICE.HC_6WV) Or (g_subdevice = T_SUBDEVICE.HC_3AO_6WV) Then
                         RegisterValue(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.cbFanStageInput)
                     Else
                         RegisterValue(i - startAddress) = uctlFanCoil1.ReadValueFromCtrl(uctlFanCoil1.nudFanStageInputEC)
                     End If
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_HEAT_OUTPUT '= 271
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_HEAT_OUTPUT '= 271
                     ' On other subdevices this slot keeps its default 0.
                     If (g_subdevice = T_SUBDEVICE.JOY_3AO) Or (g_subdevice = T_SUBDEVICE.HC_3AO_6WV) Then
                         RegisterValue(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudDefaultHeatOutput)
                     End If
 
-                Case JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG.MB_HR_REGOS_COOL_OUTPUT '= 272
+                Case T_ADDRESS_HOLDINGREG.MB_HR_REGOS_COOL_OUTPUT '= 272
                     If (g_subdevice = T_SUBDEVICE.JOY_3AO) Or (g_subdevice = T_SUBDEVICE.HC_3AO_6WV) Then
                         RegisterValue(i - startAddress) = uctlController1.ReadValueFromCtrl(uctlController1.nudDefaultCoolOutput)
                     End If
@@ -423,7 +422,7 @@ Partial Public Class JOY_MB_FC_DevDesc
             My.Forms.frmMain.Tm_WriteValues.Enabled = False
 
             ' write multiple registers
-            RegisterValue = My.Forms.frmMain.g_ModBusDevDesc.ReadConfiguration(CType(g_lastReq.nextAddrToWrite, JOY_MB_FC_DevDesc.T_ADDRESS_CONFIGREG), reqNumRegsMax)
+            RegisterValue = My.Forms.frmMain.g_ModBusDevDesc.ReadConfiguration(g_lastReq.nextAddrToWrite, reqNumRegsMax)
 
             ' The block built by ReadConfiguration, starting at nextAddrToWrite, goes out in one
             ' request.
@@ -473,10 +472,10 @@ Partial Public Class JOY_MB_FC_DevDesc
             ' address advances either way, so unchanged registers cause no bus traffic. Example:
             ' starting at 255, if only occupancy at 257 changed, only the third call writes a
             ' value.
-            If My.Forms.frmMain.g_ModBusDevDesc.CheckValueFromCtrl(CType(g_lastReq.nextAddrToWrite, JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG)) Then
+            If My.Forms.frmMain.g_ModBusDevDesc.CheckValueFromCtrl(g_lastReq.nextAddrToWrite) Then
                 ' With a count of 1 ReadHolding returns a one-element array, taken from the same
                 ' control that was just checked.
-                RegisterValue = My.Forms.frmMain.g_ModBusDevDesc.ReadHolding(CType(g_lastReq.nextAddrToWrite, JOY_MB_FC_DevDesc.T_ADDRESS_HOLDINGREG), reqNumRegsMax)
+                RegisterValue = My.Forms.frmMain.g_ModBusDevDesc.ReadHolding(g_lastReq.nextAddrToWrite, reqNumRegsMax)
 
                 ' Modbus master write multiple registers
                 master.WriteMultipleRegisters(CByte(slaveId), CUShort(g_lastReq.nextAddrToWrite), RegisterValue)

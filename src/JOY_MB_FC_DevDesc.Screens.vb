@@ -1,7 +1,4 @@
-Imports System.Xml.Serialization
-
 Partial Public Class JOY_MB_FC_DevDesc
-    Implements IDevDesc
 
 
 
