@@ -1,9 +1,4 @@
-Imports System
-Imports JOYConfigSW.JOY_MB_FC_DevDesc
-Imports Modbus.Device
-Imports Modbus.Data
 Imports System.IO.Ports
-Imports System.ComponentModel
 <Serializable()> Partial Public Class JOY_MB_FC_DevDesc
    Implements IDevDesc
 

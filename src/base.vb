@@ -1,8 +1,4 @@
-Imports Microsoft.VisualBasic
-Imports Modbus.IO
 Imports Modbus.Device
-Imports Modbus.Data
-Imports System
 
 ''' <summary>
 ''' Module-wide state and constants shared by the whole tool.

@@ -1,5 +1,3 @@
-Imports System.Resources
-
 Partial Public Class frmMain
     ''' <summary>
     ''' Both descriptors exist for the whole session; only the one matching g_device is used by the

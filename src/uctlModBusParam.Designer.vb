@@ -1,6 +1,4 @@
 Imports System.IO.Ports
-Imports Modbus.Device
-Imports System.Text
 <System.Serializable(), _
 Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class uctlModBusParam

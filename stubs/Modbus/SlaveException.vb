@@ -23,9 +23,3 @@ Namespace Modbus
         End Function
     End Class
 End Namespace
-
-' Stand-in for NModbus's Modbus.Data namespace; JOYConfigSW imports it but uses nothing from it.
-Namespace Modbus.Data
-    Friend Module DataNamespace
-    End Module
-End Namespace
