@@ -1,11 +1,5 @@
 Partial Public Class JOY_MB_FC_DevDesc
 
-#Region "Membervariables"
-
-
-    ' Gui-controls
-#End Region
-
     ''' <summary>
     ''' Shows each holding register in a received block in its screen control. rcvBuf(0) holds the
     ''' register at startAddress, so rcvBuf needs at least numRegisters entries. For example,

@@ -452,8 +452,8 @@ Partial Public Class frmMain
     ''' The parameter is untyped, so it is compared late-bound as Object. Any value not equal to
     ''' False enables the button.
     ''' </summary>
-    Public Sub HandlePollButton(ByVal WriteValueBt)
-        If WriteValueBt = False Then
+    Public Sub HandlePollButton(ByVal enable)
+        If enable = False Then
             btRead1.Enabled = False
         Else
             btRead1.Enabled = True
@@ -461,16 +461,16 @@ Partial Public Class frmMain
 
     End Sub
 
-    Public Sub HandleMonitorCheckBoxButton(ByVal WriteValueBt)
-        If WriteValueBt = False Then
+    Public Sub HandleMonitorCheckBoxButton(ByVal enable)
+        If enable = False Then
             cbMonitor.Enabled = False
         Else
             cbMonitor.Enabled = True
         End If
     End Sub
 
-    Public Sub HandleValueButton(ByVal WriteValueBt)
-        If WriteValueBt = False Then
+    Public Sub HandleValueButton(ByVal enable)
+        If enable = False Then
             btWriteValues.Enabled = False
         Else
             btWriteValues.Enabled = True
@@ -478,8 +478,8 @@ Partial Public Class frmMain
 
     End Sub
 
-    Public Sub HandleParamButton(ByVal WriteParamBt)
-        If WriteParamBt = False Then
+    Public Sub HandleParamButton(ByVal enable)
+        If enable = False Then
             btWriteParams.Enabled = False
         Else
             btWriteParams.Enabled = True
