@@ -51,13 +51,7 @@ Partial Public Class uctlCommon
                         Case Else
                             ' Other up-down controls show the register in tenths, clamped to the
                             ' control's range, e.g. 400 with Maximum 30 gives 30.0.
-                            If value / 10.0 > ud.Maximum Then
-                                ud.Value = ud.Maximum
-                            ElseIf value / 10.0 < ud.Minimum Then
-                                ud.Value = ud.Minimum
-                            Else
-                                ud.Value = value / 10.0
-                            End If
+                            ud.Value = Wandeln.LimitToRange(ud, value / 10.0)
                     End Select
                 Case "Label"
                     Dim lbl As Label = DirectCast(ctrl, Label)

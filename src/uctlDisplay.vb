@@ -63,13 +63,7 @@ Public Class uctlDisplay
                         Case Else
                             ' Other numeric fields hold the register in tenths, clamped to the
                             ' control's range, e.g. 215 shows as 21.5.
-                            If ((value / 10) > Convert.ToDouble(nud.Maximum)) Then
-                                nud.Value = nud.Maximum
-                            ElseIf (value / 10) < Convert.ToDouble(nud.Minimum) Then
-                                nud.Value = nud.Minimum
-                            Else
-                                nud.Value = value / 10
-                            End If
+                            nud.Value = Wandeln.LimitToRange(nud, value / 10)
 
                     End Select
                 Case "Label"

@@ -50,13 +50,7 @@ Public Class uctlSetpoint
                             Case Else
                                 ' The value is clamped here because assigning outside Minimum to
                                 ' Maximum throws.
-                                If value / 10 > .Maximum Then
-                                    .Value = .Maximum
-                                ElseIf value / 10 < .Minimum Then
-                                    .Value = .Minimum
-                                Else
-                                    .Value = value / 10
-                                End If
+                                .Value = Wandeln.LimitToRange(ctrl, value / 10)
 
                         End Select
 
