@@ -17,6 +17,10 @@ Partial Public Class uctlCommon
     ''' Holds the unit-code register between the tbUnitCode and tbFirmware writes.
     ''' </summary>
     Private buffer As UInt16
+    ''' <summary>
+    ''' What a sensor offset field shows for the sensor-fault register value &H7FFF.
+    ''' </summary>
+    Private Const SENSOR_FAULT_SHOWN As Decimal = 999.9D
 
 
     Public Function WriteValueToCtrl(ByVal ctrl As Control, ByVal value As UInt16) As Boolean
@@ -34,8 +38,8 @@ Partial Public Class uctlCommon
                             ' shown as 999.9, which ReadValueFromCtrl turns back into &H7FFF. The
                             ' maximum is widened for it, and the unit limits keep it while it shows.
                             If (value = &H7FFF) Then         ' Sensorfehler 32767
-                                ud.Maximum = 999.9D
-                                ud.Value = 999.9D            ' Anzeige in Form: 999.9
+                                ud.Maximum = SENSOR_FAULT_SHOWN
+                                ud.Value = SENSOR_FAULT_SHOWN            ' Anzeige in Form: 999.9
                             Else
                                 ' The signed value is divided by 10, e.g. 25 is shown as 2.5 and
                                 ' -12 as -1.2.
@@ -43,8 +47,8 @@ Partial Public Class uctlCommon
                             End If
                         Case "nudExternalSensorOffset"
                             If (value = &H7FFF) Then         ' Sensorfehler 32767
-                                ud.Maximum = 999.9D
-                                ud.Value = 999.9D            ' Anzeige in Form: 999.9
+                                ud.Maximum = SENSOR_FAULT_SHOWN
+                                ud.Value = SENSOR_FAULT_SHOWN            ' Anzeige in Form: 999.9
                             Else
                                 ud.Value = Wandeln.ConvertUShortToShort(value) / 10   ' Konvertierung: UInt16 nach Short mit Dezimalstelle
                             End If
@@ -213,7 +217,7 @@ Partial Public Class uctlCommon
                             ' UInt16.
                             Return CType(ud.Value, UInt16)
                         Case "nudInternalSensorOffset"
-                            If ud.Value = 999.9 Then   'Sensorfehler 32767
+                            If ud.Value = SENSOR_FAULT_SHOWN Then   'Sensorfehler 32767
                                 Return &H7FFF
                             Else
                                 ' Inverse of the display scaling, e.g. 2.5 is written as 25. The
@@ -221,7 +225,7 @@ Partial Public Class uctlCommon
                                 Return Wandeln.ConvertShortToUShort(ud.Value * 10)   'Konvertierung nach UInt16 und DatenStelle für Komma anpassen
                             End If
                         Case "nudExternalSensorOffset"
-                            If ud.Value = 999.9 Then   'Sensorfehler 32767
+                            If ud.Value = SENSOR_FAULT_SHOWN Then   'Sensorfehler 32767
                                 Return &H7FFF
                             Else
                                 Return Wandeln.ConvertShortToUShort(ud.Value * 10)   'Konvertierung nach UInt16 und DatenStelle für Komma anpassen
@@ -651,17 +655,17 @@ Partial Public Class uctlCommon
         ' which becomes 18 °F, would exceed the old maximum of 15.
         ' The sensor-fault marker 999.9 keeps its maximum and is not converted.
         nudInternalSensorOffset.Minimum = -30
-        nudInternalSensorOffset.Maximum = If(nudInternalSensorOffset.Value = 999.9D, 999.9D, 30)
+        nudInternalSensorOffset.Maximum = If(nudInternalSensorOffset.Value = SENSOR_FAULT_SHOWN, SENSOR_FAULT_SHOWN, 30)
         nudInternalSensorOffset.Increment = 0.1
 
         nudExternalSensorOffset.Minimum = -30
-        nudExternalSensorOffset.Maximum = If(nudExternalSensorOffset.Value = 999.9D, 999.9D, 30)
+        nudExternalSensorOffset.Maximum = If(nudExternalSensorOffset.Value = SENSOR_FAULT_SHOWN, SENSOR_FAULT_SHOWN, 30)
         nudExternalSensorOffset.Increment = 0.1
 
         ' The flag makes repeated calls convert only once until SetLimitsToCelsius runs.
         If (SwitchToFahrenheit = False) Then
-            If nudExternalSensorOffset.Value <> 999.9D Then nudExternalSensorOffset.Value = (nudExternalSensorOffset.Value * 9) / 5
-            If nudInternalSensorOffset.Value <> 999.9D Then nudInternalSensorOffset.Value = (nudInternalSensorOffset.Value * 9) / 5
+            If nudExternalSensorOffset.Value <> SENSOR_FAULT_SHOWN Then nudExternalSensorOffset.Value = (nudExternalSensorOffset.Value * 9) / 5
+            If nudInternalSensorOffset.Value <> SENSOR_FAULT_SHOWN Then nudInternalSensorOffset.Value = (nudInternalSensorOffset.Value * 9) / 5
             SwitchToFahrenheit = True
         End If
         SwitchToCelsius = False
@@ -673,18 +677,18 @@ Partial Public Class uctlCommon
         ' still above 15 after scaling is clamped when the maximum is set.
         ' The sensor-fault marker 999.9 is not converted and keeps its maximum.
         If (SwitchToCelsius = False) Then
-            If nudInternalSensorOffset.Value <> 999.9D Then nudInternalSensorOffset.Value = (nudInternalSensorOffset.Value * 5) / 9
-            If nudExternalSensorOffset.Value <> 999.9D Then nudExternalSensorOffset.Value = (nudExternalSensorOffset.Value * 5) / 9
+            If nudInternalSensorOffset.Value <> SENSOR_FAULT_SHOWN Then nudInternalSensorOffset.Value = (nudInternalSensorOffset.Value * 5) / 9
+            If nudExternalSensorOffset.Value <> SENSOR_FAULT_SHOWN Then nudExternalSensorOffset.Value = (nudExternalSensorOffset.Value * 5) / 9
             SwitchToCelsius = True
         End If
         SwitchToFahrenheit = False
 
         nudInternalSensorOffset.Minimum = -15
-        nudInternalSensorOffset.Maximum = If(nudInternalSensorOffset.Value = 999.9D, 999.9D, 15)
+        nudInternalSensorOffset.Maximum = If(nudInternalSensorOffset.Value = SENSOR_FAULT_SHOWN, SENSOR_FAULT_SHOWN, 15)
         nudInternalSensorOffset.Increment = 0.1
 
         nudExternalSensorOffset.Minimum = -15
-        nudExternalSensorOffset.Maximum = If(nudExternalSensorOffset.Value = 999.9D, 999.9D, 15)
+        nudExternalSensorOffset.Maximum = If(nudExternalSensorOffset.Value = SENSOR_FAULT_SHOWN, SENSOR_FAULT_SHOWN, 15)
         nudExternalSensorOffset.Increment = 0.1
 
     End Sub
