@@ -506,7 +506,8 @@ Public Class uctlDisplay
         End If
 
 
-        ' Before firmware 1.2.x the main screen offers two entries and the selection is forced to 0.
+        ' Before firmware 1.2.x the main screen offers two entries and the selection is forced
+        ' to 0.
         If g_swVersion < T_SW_VERSIONS.VERSION_1_2_x Then
             selIndex = 0
             cbShowMainScreen.Items.Clear()
@@ -522,8 +523,8 @@ Public Class uctlDisplay
             End If
         Else
 
-            ' From firmware 1.2.x there are three entries and the previous selection is kept. Index 2 is
-            ' valid only in this branch.
+            ' From firmware 1.2.x there are three entries and the previous selection is kept.
+            ' Index 2 is valid only in this branch.
             selIndex = cbShowMainScreen.SelectedIndex
             cbShowMainScreen.Items.Clear()
             cbShowMainScreen.Items.Add("Raumtemperatur")

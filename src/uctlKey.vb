@@ -261,8 +261,8 @@ Public Class uctlKey
     End Sub
 
     ''' <summary>
-    ''' Thresholds: the center key needs firmware 1.3.x, the parameter-menu lock needs 1.4.x, and the
-    ''' fan-key AUTO option needs 1.5.x and is never shown on the 6WV variants.
+    ''' Thresholds: the center key needs firmware 1.3.x, the parameter-menu lock needs 1.4.x, and
+    ''' the fan-key AUTO option needs 1.5.x and is never shown on the 6WV variants.
     ''' </summary>
     Public Sub SetVersionDependentControlItems()
 
